@@ -22,8 +22,12 @@ Public Class ClsCommand
     Public Sub closedb()
         cn.Close()
     End Sub
-    Public Sub ReadData(ByVal sql As String)
+    Public Sub ReadData(ByVal sql As String, ByVal ParamArray values() As Object)
         cm = New OleDbCommand(sql, cn)
+        ' Each value binds to the next ? placeholder in sql, in order.
+        For Each v As Object In values
+            cm.Parameters.AddWithValue("?", v)
+        Next
         ' ReadData makes a new command, so the open transaction is attached again here. OLE DB
         ' refuses a command with no transaction while one is pending.
         If TR_Start = True Then
@@ -86,10 +90,14 @@ Public Class ClsCommand
     ''' <summary>
     ''' This returns 0 both on failure and when no rows matched. Only ErrorStarus tells them apart.
     ''' </summary>
-    Public Function ExcData(ByVal sql As String) As Integer
+    Public Function ExcData(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
         Dim bulk As Integer = 0
         Try
             cm.CommandText = sql
+            cm.Parameters.Clear()
+            For Each v As Object In values
+                cm.Parameters.AddWithValue("?", v)
+            Next
             bulk = cm.ExecuteNonQuery()
         Catch ex As Exception
             bulk = 0

@@ -108,7 +108,7 @@ Public Class MDIControlTable
 
     Private Sub MDIControlTable_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         login()
-        tsbFullname.Text = config.FullUserName & " " & "แผนกวิชา" & config.SaveDepartmentName
+        tsbFullname.Text = config.SaveFullname & " " & "แผนกวิชา" & config.SaveDepartmentName
     End Sub
     Sub login()
         Dim frmlog As New frmLogin

@@ -2,12 +2,6 @@ Partial Public Class frmTabelManament
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Form for editing the weekly timetable. The wParam of 2 sent with this message is HTCAPTION,
-    ''' so default processing treats the press as a press on a title bar.
-    ''' </summary>
-    Public Const WM_NCLBUTTONDOWN As Integer = &HA1
-
-    ''' <summary>
     ''' DoDragDrop runs a modal drag loop and returns only when the drag ends, so the button checks
     ''' below run after it for every press, right-clicks included. The handlers for lblP3 to lblP6
     ''' repeat this sequence.
