@@ -29,8 +29,9 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Open()
             Inner.Open()
-            ' Several connections are open at once, often a reader on one while another commits.
-            Using pragma As New SqliteCommand("PRAGMA journal_mode=WAL; PRAGMA busy_timeout=5000;", Inner)
+            ' Several connections are open at once, often a reader on one while another commits: the
+            ' schema puts the file in WAL mode, and a writer waits here for another to finish.
+            Using pragma As New SqliteCommand("PRAGMA busy_timeout=5000;", Inner)
                 pragma.ExecuteNonQuery()
             End Using
         End Sub
