@@ -9,11 +9,12 @@ Public Module TestDb
     Public Answers As New Queue(Of String)
     Public Shown As New List(Of String)
     Private WithEvents answerTimer As Timer
+    Private dbFile As String
 
     ''' <summary>Makes a fresh database and runs each SQL statement given on it.</summary>
     Public Sub NewDatabase(ByVal ParamArray seed() As String)
-        Dim file As String = Path.Combine(Path.GetTempPath(), "elletra-" & Guid.NewGuid().ToString("N") & ".mdb")
-        Using cn As New SqliteConnection("Data Source=" & file)
+        dbFile = Path.Combine(Path.GetTempPath(), "elletra-" & Guid.NewGuid().ToString("N") & ".mdb")
+        Using cn As New SqliteConnection("Data Source=" & dbFile)
             cn.Open()
             Dim schema As String = System.IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BCTDatabase.sql"))
             For Each sql As String In New String() {schema}.Concat(seed)
@@ -22,12 +23,15 @@ Public Module TestDb
                 End Using
             Next
         End Using
-        config.Strcon = "Provider=Microsoft.ACE.OLEDB.12.0;data source=" & file & ";jet OLEDB:Database Password=x"
+        config.Strcon = "Provider=Microsoft.ACE.OLEDB.12.0;data source=" & dbFile & ";jet OLEDB:Database Password=x"
         Answers.Clear()
         Shown.Clear()
     End Sub
 
-    ''' <summary>The next dialogs are answered in this order: a button's text, or "=text" for an input box.</summary>
+    ''' <summary>
+    ''' The next dialogs are answered in this order: a button's text, "=text" for an input box, or
+    ''' "#n" to double-click row n of a pick-list ("#-1" closes it).
+    ''' </summary>
     Public Sub Answer(ByVal ParamArray buttons() As String)
         For Each b As String In buttons
             Answers.Enqueue(b)
@@ -40,16 +44,26 @@ Public Module TestDb
 
     Private Sub answerTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerTimer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            Dim name As String = f.GetType().Name
-            If Not (name.Contains("MessageBox") OrElse name.Contains("InputBox")) OrElse Not f.Visible Then Continue For
+            If Not f.Modal OrElse Not f.Visible Then Continue For
             Dim texts As New List(Of String)
             Dim buttons As New List(Of Button)
             Collect(f, texts, buttons)
+            Dim message = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If message IsNot Nothing Then texts.Add(message.GetValue(f))
             Shown.Add(f.Text & "|" & String.Join("|", texts))
             Dim wanted As String = If(Answers.Count > 0, Answers.Dequeue(), "OK")
+            If wanted.StartsWith("#") Then
+                ' A pick-list: double-click row n of its list, or close it when n is -1.
+                Dim list As ListView = f.Controls.OfType(Of ListView).First()
+                Dim row As Integer = CInt(wanted.Substring(1))
+                If row < 0 Then f.Close() : Continue For
+                list.Items(row).Selected = True
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
+                Continue For
+            End If
             If wanted.StartsWith("=") Then
-                For Each c As Control In f.Controls.Cast(Of Control).Where(Function(x) TypeOf x Is TextBox)
-                    c.Text = wanted.Substring(1)
+                For Each box As TextBox In f.Controls.OfType(Of TextBox)()
+                    box.Text = wanted.Substring(1)
                 Next
                 wanted = "OK"
             End If
@@ -65,17 +79,21 @@ Public Module TestDb
         Next
     End Sub
 
-    ''' <summary>Runs one query on the current database and gives the first column of the first row.</summary>
+    ''' <summary>Runs one query on the current database and gives the first value, or Nothing.</summary>
     Public Function Scalar(ByVal sql As String) As String
-        Dim db As New ClsCommand
-        db.ReadData(sql)
-        Dim value As String = Nothing
-        If db.dr.Read() Then value = db.dr.Item(GetFirstColumn(sql)).ToString
-        db.closedb()
-        Return value
+        Using cn As New SqliteConnection("Data Source=" & dbFile)
+            cn.Open()
+            Using cmd As New SqliteCommand(sql, cn)
+                Dim value As Object = cmd.ExecuteScalar()
+                Return If(value Is Nothing, Nothing, value.ToString())
+            End Using
+        End Using
     End Function
+End Module
 
-    Private Function GetFirstColumn(ByVal sql As String) As String
-        Return sql.Trim().Substring(7).Split(","c, " "c)(0)
-    End Function
+Public Module Keys
+    ''' <summary>Sends Enter to a box, as a user pressing the key does.</summary>
+    Public Sub PressEnter(ByVal box As Control)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {New KeyPressEventArgs(ChrW(13))})
+    End Sub
 End Module
