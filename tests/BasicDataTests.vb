@@ -8,6 +8,7 @@ Public Class BasicDataTests
         f.Show()
         f.DepId.Text = "02"
         PressEnter(f.DepId)
+        f.DepName.Focus()
         f.DepName.Text = "การบัญชี"
         f.DepChief.Text = "ครูสมชาย"
         Answer("Yes", "OK")
@@ -39,5 +40,165 @@ Public Class BasicDataTests
         Assert.Contains(Shown, Function(s) s.Contains(Refused))
         Assert.Equal("1", Scalar("SELECT count(*) AS n FROM tb_department"))
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GroupTakesDepartmentAndAdvisorFromTheirLists()
+        NewDatabase("INSERT INTO tb_teacher(Tid, TFullname, DepId) VALUES ('T01', 'ครูสมศรี', '01')")
+        Dim f As New frmGroupControl
+        f.Show()
+        f.GId.Text = "G1"
+        PressEnter(f.GId)
+        f.Gname.Focus()
+        f.Gname.Text = "ชคธ.1/1"
+        f.GVolume.Text = "30"
+        Answer("#0")
+        f.Button2.PerformClick()
+        Assert.Equal("คอมพิวเตอร์ธุรกิจ", f.DepName.Text)
+        Answer("#0")
+        f.Button3.PerformClick()
+        Assert.Equal("ครูสมศรี", f.TFullname.Text)
+        Answer("Yes", "OK")
+        f.btOk.PerformClick()
+        Assert.Equal("ชคธ.1/1|T01|01|30", Scalar("SELECT Gname || '|' || Tid || '|' || DepId || '|' || GVolume FROM tb_group WHERE GId='G1'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TeacherIsSavedAndPickedBackFromTheTeacherList()
+        NewDatabase()
+        Dim f As New frmTeacherControl
+        f.Show()
+        f.Tid.Text = "T02"
+        PressEnter(f.Tid)
+        f.TFullname.Focus()
+        f.TFullname.Text = "ครูสมหญิง"
+        f.TNickname.Text = "หญิง"
+        Answer("#0")
+        f.Button3.PerformClick()
+        Assert.Equal("คอมพิวเตอร์ธุรกิจ", f.DepName.Text)
+        Answer("Yes", "OK")
+        f.btOk.PerformClick()
+        Assert.Equal("ครูสมหญิง", Scalar("SELECT TFullname FROM tb_teacher WHERE Tid='T02' AND DepId='01'"))
+
+        Dim again As New frmTeacherControl
+        again.Show()
+        Answer("#0")
+        again.Button1.PerformClick()
+        Assert.Equal("T02", again.Tid.Text)
+        Assert.Equal("หญิง", again.TNickname.Text)
+        again.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SubjectWithTheoryAndPracticeSavesTwoRowsFoundByTheListSearch()
+        NewDatabase()
+        Dim f As New frmSubject
+        f.Show()
+        f.SubId.Text = "2204-2101"
+        PressEnter(f.SubId)
+        f.SubjectsName.Focus()
+        f.SubjectsName.Text = "คอมพิวเตอร์"
+        f.CreditValue.Text = "3"
+        f.TPeriod.Text = "2"
+        f.PPeriod.Text = "3"
+        f.CheckBox1.Checked = True
+        Answer("Yes", "OK")
+        f.btOk.PerformClick()
+        Assert.Equal("คอมพิวเตอร์(ท)|2", Scalar("SELECT SubjectsName || '|' || PeriodPerWeek FROM tb_subject WHERE SubId='2204-2101'"))
+        Assert.Equal("คอมพิวเตอร์(ป)|3", Scalar("SELECT SubjectsName || '|' || PeriodPerWeek FROM tb_subject WHERE SubId='2204-2101.'"))
+
+        Dim list As New frmSubjectList
+        list.Show()
+        list.cboIf.Text = "ค้นหาจากชื่อวิชา"
+        list.txtData.Text = "(ป)"
+        PressEnter(list.txtData)
+        Assert.Equal(1, list.ListView1.Items.Count)
+        Assert.Equal("2204-2101.", list.ListView1.Items(0).SubItems(1).Text)
+        list.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RoomIsSavedWithItsDepartment()
+        NewDatabase()
+        Dim f As New frmRoomControl
+        f.Show()
+        f.roomId.Text = "R101"
+        PressEnter(f.roomId)
+        f.roomName.Focus()
+        f.roomName.Text = "ห้องคอม 1"
+        Answer("#0")
+        f.Button2.PerformClick()
+        Answer("Yes", "OK")
+        f.btOk.PerformClick()
+        Assert.Equal("ห้องคอม 1|01", Scalar("SELECT roomName || '|' || DepId FROM tb_room WHERE roomId='R101'"))
+        Answer("#0")
+        f.Button1.PerformClick()
+        Assert.Equal("R101", f.roomId.Text)
+        Assert.True(f.btDelete.Enabled)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SignerNamesAreSavedInConfigRowOne()
+        NewDatabase()
+        Dim f As New frmSingControl
+        f.Show()
+        f.PlanderName.Text = "นายวางแผน"
+        f.subDirName.Text = "นายรอง"
+        f.DirName.Text = "นายผู้อำนวยการ"
+        Answer("Yes", "OK")
+        f.OK_Button.PerformClick()
+        f.Close()
+        Dim again As New frmSingControl
+        again.Show()
+        Assert.Equal("นายรอง", again.subDirName.Text)
+        Assert.Equal("นายผู้อำนวยการ", again.DirName.Text)
+        again.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NewUserCanLogIn()
+        NewDatabase()
+        Dim f As New frmUserControl
+        f.Show()
+        f.User_name.Text = "somsri"
+        PressEnter(f.User_name)
+        f.Full_name.Focus()
+        f.Full_name.Text = "สมศรี ใจดี"
+        f.Pass_word.Text = "pw"
+        f.TryPass_word.Text = "pw"
+        Answer("#0")
+        f.Button2.PerformClick()
+        Answer("Yes", "OK")
+        f.btOk.PerformClick()
+        f.Close()
+
+        Dim login As New frmLogin
+        login.UsernameTextBox.Text = "somsri"
+        login.PasswordTextBox.Text = "pw"
+        login.HaveRows()
+        Assert.True(login.Hv)
+        Assert.Equal("สมศรี ใจดี", config.SaveFullname)
+        Assert.False(config.SaveIsadmin)
+        login.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseSettingsAreSavedAndShownAgain()
+        Dim f As New frmConfig
+        f.Show()
+        f.txtServerName.Text = "127.0.0.1"
+        f.txtUserName.Text = "teacher"
+        f.txtPassword.Text = "secret"
+        Answer("OK")
+        f.OK_Button.PerformClick()
+        f.Close()
+        Dim again As New frmConfig
+        again.Show()
+        Assert.Equal("127.0.0.1|teacher|secret", again.txtServerName.Text & "|" & again.txtUserName.Text & "|" & again.txtPassword.Text)
+        again.Close()
     End Sub
 End Class

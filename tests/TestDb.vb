@@ -1,6 +1,9 @@
 Imports System.IO
 Imports Mono.Data.Sqlite
 
+' The forms share one display and the config module, so tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Test helpers: a new database made from the shipped schema, with config.Strcon pointed at it,
 ''' and an answerer for the message boxes and input boxes that the forms open.
@@ -8,7 +11,9 @@ Imports Mono.Data.Sqlite
 Public Module TestDb
     Public Answers As New Queue(Of String)
     Public Shown As New List(Of String)
-    Private WithEvents answerTimer As Timer
+    ' A WinForms timer ticks only in the message loop of the thread that made it, and xunit may run
+    ' each test on another thread.
+    <ThreadStatic> Private answerTimer As Timer
     Private dbFile As String
 
     ''' <summary>Makes a fresh database and runs each SQL statement given on it.</summary>
@@ -38,11 +43,12 @@ Public Module TestDb
         Next
         If answerTimer Is Nothing Then
             answerTimer = New Timer With {.Interval = 50}
+            AddHandler answerTimer.Tick, AddressOf answerTimer_Tick
             answerTimer.Start()
         End If
     End Sub
 
-    Private Sub answerTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerTimer.Tick
+    Private Sub answerTimer_Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Modal OrElse Not f.Visible Then Continue For
             Dim texts As New List(Of String)
@@ -68,7 +74,8 @@ Public Module TestDb
                 wanted = "OK"
             End If
             Dim target As Button = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = wanted)
-            If target IsNot Nothing Then target.PerformClick()
+            ' A dialog that the test did not expect is closed, so that no test waits on it.
+            If target IsNot Nothing Then target.PerformClick() Else f.Close()
         Next
     End Sub
 
