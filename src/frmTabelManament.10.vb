@@ -242,7 +242,7 @@ Partial Public Class frmTabelManament
     End Sub
 
     Private Sub mnuStudentAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStudentAdd.Click
-        Dim frm As New frmDepartmentControl
+        Dim frm As New frmGroupControl
         frm.ShowDialog()
         frm.Dispose()
     End Sub

@@ -35,7 +35,7 @@ Public Module TestDb
 
     ''' <summary>
     ''' The next dialogs are answered in this order: a button's text, "=text" for an input box, or
-    ''' "#n" to double-click row n of a pick-list ("#-1" closes it).
+    ''' "#n" to double-click row n of a pick-list ("#-1" closes any form).
     ''' </summary>
     Public Sub Answer(ByVal ParamArray buttons() As String)
         For Each b As String In buttons
@@ -60,9 +60,10 @@ Public Module TestDb
             Dim wanted As String = If(Answers.Count > 0, Answers.Dequeue(), "OK")
             If wanted.StartsWith("#") Then
                 ' A pick-list: double-click row n of its list, or close it when n is -1.
-                Dim list As ListView = f.Controls.OfType(Of ListView).First()
                 Dim row As Integer = CInt(wanted.Substring(1))
                 If row < 0 Then f.Close() : Continue For
+                Dim list As ListView = f.Controls.OfType(Of ListView).First()
+                list.SelectedItems.Clear()
                 list.Items(row).Selected = True
                 GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
                 Continue For

@@ -1,0 +1,134 @@
+Public Class TimetableTests
+    Const Term As String = "1/2557"
+
+    ''' <summary>Two teachers, two groups, two subjects, a room, and three plan rows of the term.</summary>
+    Private Function OpenTimetable() As frmTabelManament
+        NewDatabase("INSERT INTO tb_teacher(Tid, TFullname, TNickname, DepId) VALUES ('T01', 'ครูสมศรี', 'ศรี', '01'), ('T02', 'ครูสมชาย', 'ชาย', '01')",
+                    "INSERT INTO tb_group(GId, Gname, Tid, DepId) VALUES ('G1', 'ชคธ.1/1', 'T01', '01'), ('G2', 'ชคธ.1/2', 'T02', '01')",
+                    "INSERT INTO tb_subject(SubId, SubjectsName, PeriodPerWeek) VALUES ('S1', 'คอมพิวเตอร์', '2'), ('S2', 'บัญชี', '1')",
+                    "INSERT INTO tb_room(roomId, roomName, DepId) VALUES ('R101', 'ห้องคอม', '01'), ('R102', 'ห้องบัญชี', '01')",
+                    "INSERT INTO tb_planner(onTerm, SubId, GId, Tid, PeriodPerWeek) VALUES ('" & Term & "', 'S1', 'G1', 'T01', '2'), ('" & Term & "', 'S2', 'G1', 'T01', '1'), ('" & Term & "', 'S2', 'G2', 'T02', '1')")
+        config.SaveDepId = "01"
+        config.myterm = Term
+        config.SetOnterm = Term
+        Dim f As New frmTabelManament
+        Answer("OK")
+        f.Show()
+        Return f
+    End Function
+
+    Private Sub Choose(ByVal list As ListView, ByVal row As Integer, ByVal doubleClick As Boolean)
+        list.SelectedItems.Clear()
+        list.Items(row).Selected = True
+        Dim name As String = If(doubleClick, "OnDoubleClick", "OnClick")
+        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Drops a period label on a cell of the grid, as the mouse does at the end of a drag.</summary>
+    Private Sub Drop(ByVal period As Label, ByVal cell As TimeItem)
+        Dim e As New DragEventArgs(New DataObject(period), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cell.lblSNo, New Object() {e})
+    End Sub
+
+    Private Function RowOf(ByVal f As frmTabelManament, ByVal subject As String, ByVal teacher As String) As Integer
+        For i As Integer = 0 To f.ListView4.Items.Count - 1
+            If f.ListView4.Items(i).SubItems(3).Text = subject And f.ListView4.Items(i).SubItems(21).Text = teacher Then Return i
+        Next
+        Return -1
+    End Function
+
+    <Fact>
+    Public Sub DroppedPeriodIsStoredAndShownInRoomTeacherAndGroupGrids()
+        Dim f = OpenTimetable()
+        Choose(f.ListView1, 0, False)
+        Assert.Equal("R101", f.lblRoom.Text)
+        Choose(f.ListView4, RowOf(f, "S1", "T01"), True)
+        Assert.True(f.lblP2.Visible)
+        Assert.False(f.lblP3.Visible)
+        Drop(f.lblP1, f.A1)
+        Assert.Equal("A1|R101", Scalar("SELECT P1 || '|' || R1 FROM tb_planner WHERE SubId='S1'"))
+        Assert.Equal("S1", f.A1.lblSNo.Text)
+
+        Choose(f.ListView2, 0, True)
+        Assert.Equal("S1|ชคธ.1/1|R101", f.A1.lblSNo.Text & "|" & f.A1.lblCNo.Text & "|" & f.A1.lblRNo.Text)
+        Choose(f.ListView3, 0, True)
+        Assert.Equal("S1", f.A1.lblSNo.Text)
+        Assert.Equal("ครูสมศรี", f.A1.lblCNo.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TeacherWhoTeachesInThatPeriodIsRefused()
+        Dim f = OpenTimetable()
+        Choose(f.ListView1, 0, False)
+        Choose(f.ListView4, RowOf(f, "S1", "T01"), True)
+        Drop(f.lblP1, f.A1)
+        Answer("OK")
+        Drop(f.lblP2, f.A1)
+        Assert.Contains(Shown, Function(s) s.Contains("ไม่สามารถจัดตารางคาบนี้ได้ เนื่องจากผู้สอนท่านนี้ มีตารางสอนคาบนี้แล้ว"))
+        Assert.Equal("A1||", Scalar("SELECT P1 || '|' || P2 || '|' || R2 FROM tb_planner WHERE SubId='S1'"))
+
+        ' Another teacher may take the same period in another room.
+        Choose(f.ListView1, 1, False)
+        Choose(f.ListView4, RowOf(f, "S2", "T02"), True)
+        Drop(f.lblP1, f.A1)
+        Assert.Equal("A1|R102", Scalar("SELECT P1 || '|' || R1 FROM tb_planner WHERE SubId='S2' AND Tid='T02'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CancelledPeriodIsClearedFromThePlanAndTheGrid()
+        Dim f = OpenTimetable()
+        Choose(f.ListView1, 0, False)
+        Choose(f.ListView4, RowOf(f, "S1", "T01"), True)
+        Drop(f.lblP2, f.C3)
+        Choose(f.ListView1, 0, True)
+        Assert.Equal("S1", f.C3.lblSNo.Text)
+        Choose(f.ListView4, RowOf(f, "S1", "T01"), True)
+        f.CancelPeriod("lblP2")
+        Assert.Equal("|", Scalar("SELECT P2 || '|' || R2 FROM tb_planner WHERE SubId='S1'"))
+        Assert.Equal("", f.C3.lblSNo.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ShowAllTogglesListOtherDepartmentsToo()
+        Dim f = OpenTimetable()
+        Dim db As New ClsCommand
+        db.TRRun()
+        db.ExcData("INSERT INTO tb_room(roomId, DepId) VALUES ('R900', '99')")
+        db.ExcData("INSERT INTO tb_teacher(Tid, DepId) VALUES ('T900', '99')")
+        db.ExcData("INSERT INTO tb_group(GId, DepId) VALUES ('G900', '99')")
+        db.ExcData("INSERT INTO tb_planner(onTerm, SubId, GId, Tid, PeriodPerWeek) VALUES ('" & Term & "', 'S1', 'G900', 'T900', '1')")
+        db.Commit()
+        db.closedb()
+        f.mnuShowAllRoom.PerformClick()
+        Assert.Equal(3, f.ListView1.Items.Count)
+        f.mnuNotShowAllRoom.PerformClick()
+        Assert.Equal(2, f.ListView1.Items.Count)
+        f.mnuShowAllGroup.PerformClick()
+        Assert.Equal(3, f.ListView3.Items.Count)
+        f.mnuShowAllGroup.PerformClick()
+        Assert.Equal(2, f.ListView3.Items.Count)
+        f.mnuShowAllTeacher.PerformClick()
+        Assert.Equal(3, f.ListView2.Items.Count)
+        Choose(f.ListView2, 0, False)
+        Assert.Equal(2, f.ListView4.Items.Count)
+        f.mnuShowAllSubject.PerformClick()
+        Assert.Equal(4, f.ListView4.Items.Count)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AddMenusOpenTheMatchingDataForms()
+        Dim f = OpenTimetable()
+        Dim opened As New List(Of String)
+        For Each item As ToolStripMenuItem In New ToolStripMenuItem() {f.mnuStudentAdd, f.mnuTeacherAdd, f.mnuAreaAdd}
+            Answer("#-1")
+            item.PerformClick()
+            opened.Add(Shown.Last().Split("|"c)(0))
+        Next
+        Assert.Equal(New String() {"กลุ่มห้องผู้เรียน", "ครูผู้สอน", "ห้องเรียน/พื้นที่"}, opened.Select(Function(s) s.Trim()).ToArray())
+        f.Close()
+    End Sub
+End Class
