@@ -105,3 +105,21 @@ Public Module Keys
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {New KeyPressEventArgs(ChrW(13))})
     End Sub
 End Module
+
+Public Module Exports
+    ''' <summary>
+    ''' The exports read their templates from Application.StartupPath, which under the test host is
+    ''' the host's own folder, so the built templates are put there; and they write c:\ names, which
+    ''' land in a folder named c: in the working folder.
+    ''' </summary>
+    Public Sub PrepareExport()
+        For Each template As String In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.Tem")
+            IO.File.Copy(template, IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(template)), True)
+        Next
+        IO.Directory.CreateDirectory(IO.Path.Combine(Environment.CurrentDirectory, "c:"))
+    End Sub
+
+    Public Function OutputFile(ByVal name As String) As String
+        Return IO.Path.Combine(Environment.CurrentDirectory, "c:", name)
+    End Function
+End Module
