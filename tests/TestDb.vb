@@ -9,7 +9,7 @@ Imports Mono.Data.Sqlite
 ''' and an answerer for the message boxes and input boxes that the forms open.
 ''' </summary>
 Public Module TestDb
-    Public Answers As New Queue(Of String)
+    Public Answers As New Queue(Of Object)
     Public Shown As New List(Of String)
     ' A WinForms timer ticks only in the message loop of the thread that made it, and xunit may run
     ' each test on another thread.
@@ -35,10 +35,10 @@ Public Module TestDb
 
     ''' <summary>
     ''' The next dialogs are answered in this order: a button's text, "=text" for an input box, or
-    ''' "#n" to double-click row n of a pick-list ("#-1" closes any form).
+    ''' "#n" to double-click row n of a pick-list ("#-1" closes any form), or an Action(Of Form).
     ''' </summary>
-    Public Sub Answer(ByVal ParamArray buttons() As String)
-        For Each b As String In buttons
+    Public Sub Answer(ByVal ParamArray buttons() As Object)
+        For Each b As Object In buttons
             Answers.Enqueue(b)
         Next
         If answerTimer Is Nothing Then
@@ -49,15 +49,20 @@ Public Module TestDb
     End Sub
 
     Private Sub answerTimer_Tick(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Modal OrElse Not f.Visible Then Continue For
+        ' Only the topmost dialog is answered: the one opened last.
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal And x.Visible).Reverse().Take(1).ToList()
             Dim texts As New List(Of String)
             Dim buttons As New List(Of Button)
             Collect(f, texts, buttons)
             Dim message = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If message IsNot Nothing Then texts.Add(message.GetValue(f))
             Shown.Add(f.Text & "|" & String.Join("|", texts))
-            Dim wanted As String = If(Answers.Count > 0, Answers.Dequeue(), "OK")
+            Dim reply As Object = If(Answers.Count > 0, Answers.Dequeue(), "")
+            If TypeOf reply Is Action(Of Form) Then
+                CType(reply, Action(Of Form))(f)
+                Continue For
+            End If
+            Dim wanted As String = reply
             If wanted.StartsWith("#") Then
                 ' A pick-list: double-click row n of its list, or close it when n is -1.
                 Dim row As Integer = CInt(wanted.Substring(1))
