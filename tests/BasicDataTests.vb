@@ -190,7 +190,7 @@ Public Class BasicDataTests
     Public Sub DatabaseSettingsAreSavedAndShownAgain()
         Dim f As New frmConfig
         f.Show()
-        f.txtServerName.Text = "127.0.0.1"
+        f.txtServerName.Text = "dbserver"
         f.txtUserName.Text = "teacher"
         f.txtPassword.Text = "secret"
         Answer("OK")
@@ -198,7 +198,7 @@ Public Class BasicDataTests
         f.Close()
         Dim again As New frmConfig
         again.Show()
-        Assert.Equal("127.0.0.1|teacher|secret", again.txtServerName.Text & "|" & again.txtUserName.Text & "|" & again.txtPassword.Text)
+        Assert.Equal("dbserver|teacher|secret", again.txtServerName.Text & "|" & again.txtUserName.Text & "|" & again.txtPassword.Text)
         again.Close()
     End Sub
 End Class
