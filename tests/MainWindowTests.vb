@@ -85,8 +85,7 @@ Public Class MainWindowTests
                                        planned = String.Join(",", plan.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text))
                                        plan.Close()
                                    End Sub))
-        f.ListView1.Items(0).Selected = True
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ListView1, New Object() {EventArgs.Empty})
+        Choose(f.ListView1, 0, True)
         Assert.Equal("S1,", planned)
         f.Close()
     End Sub

@@ -39,9 +39,8 @@ Public Class PlannerTests
         Assert.Equal("4,2,6", Column(f, 6))
         Assert.Equal("รวมจำนวนคาบ/สัปดาห์", f.ListView1.Items(2).SubItems(4).Text)
 
-        f.ListView1.Items(0).Selected = True
         Answer("Yes", "OK")
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ListView1, New Object() {EventArgs.Empty})
+        Choose(f.ListView1, 0, True)
         Assert.Equal("S0", Scalar("SELECT group_concat(SubId) FROM tb_planner"))
         Assert.Equal("2,2", Column(f, 6))
         f.Close()

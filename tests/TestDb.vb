@@ -67,10 +67,7 @@ Public Module TestDb
                 ' A pick-list: double-click row n of its list, or close it when n is -1.
                 Dim row As Integer = CInt(wanted.Substring(1))
                 If row < 0 Then f.Close() : Continue For
-                Dim list As ListView = f.Controls.OfType(Of ListView).First()
-                list.SelectedItems.Clear()
-                list.Items(row).Selected = True
-                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
+                Choose(f.Controls.OfType(Of ListView).First(), row, True)
                 Continue For
             End If
             If wanted.StartsWith("=") Then
@@ -107,7 +104,19 @@ End Module
 Public Module Keys
     ''' <summary>Sends Enter to a box, as a user pressing the key does.</summary>
     Public Sub PressEnter(ByVal box As Control)
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {New KeyPressEventArgs(ChrW(13))})
+        Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+    End Sub
+
+    ''' <summary>Selects only row n of a list and clicks it once or twice, as the mouse does.</summary>
+    Public Sub Choose(ByVal list As ListView, ByVal row As Integer, ByVal doubleClick As Boolean)
+        list.SelectedItems.Clear()
+        list.Items(row).Selected = True
+        Raise(list, If(doubleClick, "OnDoubleClick", "OnClick"), EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Raises a control's event through its protected On... method.</summary>
+    Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {e})
     End Sub
 End Module
 

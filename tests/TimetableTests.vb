@@ -19,17 +19,10 @@ Public Class TimetableTests
         Return f
     End Function
 
-    Private Sub Choose(ByVal list As ListView, ByVal row As Integer, ByVal doubleClick As Boolean)
-        list.SelectedItems.Clear()
-        list.Items(row).Selected = True
-        Dim name As String = If(doubleClick, "OnDoubleClick", "OnClick")
-        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Drops a period label on a cell of the grid, as the mouse does at the end of a drag.</summary>
     Private Sub Drop(ByVal period As Label, ByVal cell As TimeItem)
         Dim e As New DragEventArgs(New DataObject(period), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cell.lblSNo, New Object() {e})
+        Raise(cell.lblSNo, "OnDragDrop", e)
     End Sub
 
     Private Function RowOf(ByVal f As frmTabelManament, ByVal subject As String, ByVal teacher As String) As Integer
