@@ -52,6 +52,7 @@ Public Class ClsCommand
         tr = cn.BeginTransaction
         cm.Transaction = tr
         TR_Start = True
+        ErrorStarus = False
 
     End Sub
     Public Sub AcceptExe()
@@ -85,6 +86,7 @@ Public Class ClsCommand
     Public Sub Rollback()
         tr.Rollback()
         TR_Start = False
+        ErrorStarus = False
     End Sub
 
     ''' <summary>
@@ -122,6 +124,7 @@ Public Class ClsCommand
         Try
             ' OLE DB binds parameters by position, not by name, so the image must be the first ?
             ' placeholder in sql.
+            cm.Parameters.Clear()
             cm.Parameters.Add("@Image", OleDbType.Binary, ImageData.Length).Value = ImageData
             cm.CommandText = sql
             bulk = cm.ExecuteNonQuery()
@@ -144,6 +147,7 @@ Public Class ClsCommand
         Dim bulk As Integer = 0
 
         Try
+            cm.Parameters.Clear()
             cm.Parameters.Add("@Image", OleDbType.Binary, ImageData.Length).Value = ImageData
             cm.CommandText = sql
             bulk = cm.ExecuteNonQuery()

@@ -71,12 +71,20 @@ Public Class MDIControlTable
             If MessageBox.Show("คุณต้องการยกเลิกการจัดตารางทั้งหมดใช่หรือไม่", "ยืนยัน", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
 
                 Pass = InputBox("รหัสผ่าน", "รหัสป้องกัน", "")
-                If Pass = "" Then
+                ' The password is that of the user who logged in.
+                Dim check As New ClsCommand
+                check.ReadData("SELECT User_name FROM tb_userlist WHERE User_name=? AND Pass_word=?", config.username, Pass)
+                Dim passOk As Boolean = check.dr.HasRows
+                check.closedb()
+                If passOk Then
                     db.ExcData(sql)
                     db.Commit()
+                    db.closedb()
+                    MessageBox.Show("บันทึกข้อมูลเรียบร้อยแล้ว", "แจ้งให้ทราบ", MessageBoxButtons.OK)
+                Else
+                    db.closedb()
+                    MessageBox.Show("ชื่อผู้ใช้งานหรือรหัสผ่านไม่ถูกต้อง", "แจ้งให้ทราบ", MessageBoxButtons.OK)
                 End If
-                db.closedb()
-                MessageBox.Show("บันทึกข้อมูลเรียบร้อยแล้ว", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             Else
                 db.closedb()
                 MessageBox.Show("ถูกยกเลิกโดยผู้ใช้งาน", "แจ้งให้ทราบ", MessageBoxButtons.OK)

@@ -351,9 +351,9 @@ Public Class MKTable
         ' the drop.
         Label16.DoDragDrop(Label16, DragDropEffects.Copy)
         If (e.Button = MouseButtons.Left) Then
-            Label1.Capture = False
+            Label16.Capture = False
             Dim m As Message
-            m = Message.Create(Label1.Handle, WM_NCLBUTTONDOWN, New IntPtr(HTCAPTION), IntPtr.Zero)
+            m = Message.Create(Label16.Handle, WM_NCLBUTTONDOWN, New IntPtr(HTCAPTION), IntPtr.Zero)
             Me.DefWndProc(m)
         End If
     End Sub

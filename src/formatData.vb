@@ -69,7 +69,7 @@ Public Class formatData
     End Function
 
     Public Function FileNameWithoutExtension(ByVal FullPath As String) As String
-        Return IO.Path.GetFileName(FullPath)
+        Return IO.Path.GetFileNameWithoutExtension(FullPath)
     End Function
 
 
@@ -78,7 +78,6 @@ Public Class formatData
     Public Function dtformatYYYYMMdd(ByVal InputyourDate As Date) As String
         Dim str As String
         str = InputyourDate.ToString("yyyy/MM/dd", System.Globalization.DateTimeFormatInfo.InvariantInfo)
-        str = InputyourDate   '2551/01/01
         Return str
     End Function
 
@@ -194,7 +193,7 @@ Public Class formatData
         If n = 0 Then
             e.Handled = True
         End If
-
+        Return b
     End Function
 
 End Class

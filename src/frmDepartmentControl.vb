@@ -76,6 +76,7 @@ Public Class frmDepartmentControl
             DB.closedb()
         Catch ex As Exception
             DB.Rollback()
+            DB.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -106,6 +107,7 @@ Public Class frmDepartmentControl
             DB.closedb()
         Catch ex As Exception
             DB.Rollback()
+            DB.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -128,11 +130,13 @@ Public Class frmDepartmentControl
                 ' next OK inserts.
                 HaveRows()
             Else
+                DB.Rollback()
                 MessageBox.Show("ถูกยกเลิกโดยผู้ใช้งาน", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             End If
             DB.closedb()
         Catch ex As Exception
             DB.Rollback()
+            DB.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub

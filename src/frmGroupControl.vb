@@ -92,6 +92,7 @@ Public Class frmGroupControl
             DB.closedb()
         Catch ex As Exception
             DB.Rollback()
+            DB.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -123,6 +124,7 @@ Public Class frmGroupControl
             DB.closedb()
         Catch ex As Exception
             DB.Rollback()
+            DB.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -143,13 +145,14 @@ Public Class frmGroupControl
                 ' False, so the next OK inserts.
                 HaveRows()
             Else
-
+                DB.Rollback()
                 MessageBox.Show("ถูกยกเลิกโดยผู้ใช้งาน", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             End If
 
             DB.closedb()
         Catch ex As Exception
             DB.Rollback()
+            DB.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -246,7 +249,7 @@ Public Class frmGroupControl
 
     Private Sub DepChief_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DepId.KeyPress
         If (Asc(e.KeyChar) = 13) Then
-            Havetacher()
+            Havedep()
             Tid.Focus()
         End If
     End Sub

@@ -5,7 +5,7 @@ Public Class frmLogin
 
     Public Sub HaveRows()
         Dim MySqlstr As String
-        If UsernameTextBox.Text = "root" And PasswordTextBox.Text = "root" Then          'โหดมั้ย
+        If UsernameTextBox.Text = My.Settings.ConfigUser And PasswordTextBox.Text = My.Settings.ConfigPassword Then          'โหดมั้ย
             Dim frmx As New frmConfig
             frmx.ShowDialog()
             frmx.Dispose()
@@ -21,6 +21,7 @@ Public Class frmLogin
             dt.dr.Read()
             Try
 
+                username = UsernameTextBox.Text
                 SaveFullname = dt.dr.Item("Full_name").ToString
                 SaveDepId = dt.dr.Item("DepId").ToString
                 SaveIsadmin = dt.dr.Item("Isadmin").ToString

@@ -3,7 +3,8 @@ Imports excel = Microsoft.Office.Interop.Excel
 
 Public Class frmPlanner
     ''' <summary>
-    ''' Index of the last selected list row, or -1 until a row has been selected.
+    ''' Index of the last selected list row, or -1 until a row has been selected. LoadData moves it
+    ''' to the same planner row in the new list, or to -1 when that row is no longer listed.
     ''' </summary>
     Dim selectrow As Integer = -1
     ''' <summary>
@@ -55,7 +56,7 @@ Public Class frmPlanner
             Try
                 db.dr.Read()
                 ' Assigning GId.Text raises GId_TextChanged, which runs this lookup again with the
-                ' id; a miss there leaves both boxes as they are.
+                ' id; a miss there clears Gname, which is filled again below.
                 GId.Text = db.dr("GId").ToString()
                 Gname.Text = db.dr("Gname").ToString()
                 LoadDataWithIf(RadioButton1, Nothing)
@@ -63,6 +64,7 @@ Public Class frmPlanner
 
             End Try
         Else
+            Gname.Text = ""
         End If
         db.closedb()
     End Sub
@@ -245,7 +247,10 @@ Public Class frmPlanner
         db.ReadData(strSql)
         Dim No As Integer = 0
         ' The list is rebuilt on each load, so column 0 is the display position and not AutoId.
+        Dim selectedId As String = ""
+        If selectrow >= 0 And selectrow < ListView1.Items.Count Then selectedId = ListView1.Items(selectrow).SubItems(8).Text
         ListView1.Items.Clear()
+        selectrow = -1
         Dim CountPeriode As Integer = 0
         If db.dr.HasRows Then
             Try
@@ -268,9 +273,9 @@ Public Class frmPlanner
 
                     Dim lvi As New ListViewItem(ListConfig)
                     ListView1.Items.Add(lvi)
-                    ' A blank or non-numeric value throws here; the empty Catch then ends the
-                    ' loop, keeping the rows added so far and their partial total.
-                    CountPeriode += Int(db.dr("PeriodPerWeek").ToString())
+                    If ListConfig(8) = selectedId Then selectrow = lvi.Index
+                    ' A blank or non-numeric value counts as 0.
+                    CountPeriode += Int(Val(db.dr("PeriodPerWeek").ToString()))
                 End While
             Catch ex As Exception
 
@@ -396,7 +401,7 @@ Public Class frmPlanner
         End If
         f.Dispose()
         Try
-            If selectrow = -1 Then
+            If selectrow = -1 Or Tid = "" Then
                 Exit Sub
             End If
             ' Column 8 holds AutoId. An empty value fails the conversion to Integer and is
@@ -477,6 +482,7 @@ Public Class frmPlanner
             LoadGroup()
         End If
         f.Dispose()
+        If G = "" Then Exit Sub
         Try
             changePlanG(G, ListView1.Items(selectrow).SubItems(8).Text)
         Catch ex As Exception
@@ -485,7 +491,7 @@ Public Class frmPlanner
     End Sub
     Sub ExportDataPlaner()
         Dim PathTemplate As String = Application.StartupPath + "\ORGPlaner.Tem"
-        Dim PathNewfile As String = "c:\ORGPlaner.xlsx"
+        Dim PathNewfile As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ORGPlaner.xlsx"
         ' Overwrites any earlier export at the same path.
         System.IO.File.Copy(PathTemplate, PathNewfile, True)
         Dim myExcel As New excel.Application
@@ -511,7 +517,7 @@ Public Class frmPlanner
 
         Next
 
-        myBooks.Close()
+        myBooks.Close(True)
         myExcel.Quit()
 
 
@@ -545,7 +551,8 @@ Public Class frmPlanner
     End Sub
 
     Private Sub Tid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tid.TextChanged
-
+        ' The name is filled again only by a lookup of the new id.
+        TFullname.Text = ""
     End Sub
 
     Private Sub mnuSort3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSort3.Click

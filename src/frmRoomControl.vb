@@ -74,6 +74,7 @@ Public Class frmRoomControl
             ts.closedb() 'ปิด connection 
         Catch ex As Exception
             ts.Rollback()
+            ts.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -100,6 +101,7 @@ Public Class frmRoomControl
             ts.closedb() 'ปิด connection 
         Catch ex As Exception
             ts.Rollback()
+            ts.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -117,11 +119,13 @@ Public Class frmRoomControl
                 MessageBox.Show("ลบข้อมูลเรียบร้อยแล้ว", "แจ้งให้ทราบ", MessageBoxButtons.OK)
                 HaveRows() 'ตรวจสอบ 
             Else
+                ts.Rollback()
                 MessageBox.Show("ถูกยกเลิกโดยผู้ใช้งาน", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             End If
             ts.closedb() 'ปิด connection 
         Catch ex As Exception
             ts.Rollback()
+            ts.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -207,8 +211,8 @@ Public Class frmRoomControl
     End Sub
 
     Private Sub DepId_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DepId.TextChanged
-        ' Runs on every change, so a lookup happens per keystroke, and a match moves focus to
-        ' DepName.
+        ' Runs on every change, so a lookup happens per keystroke; a match moves focus to DepName
+        ' only when the code was not typed in DepId.
         HaveDIP()
     End Sub
     ''' <summary>
@@ -224,7 +228,7 @@ Public Class frmRoomControl
             db.dr.Read()
             Try
                 DepName.Text = db.dr("DepName").ToString
-                DepName.Focus()
+                If Not DepId.Focused Then DepName.Focus()
             Catch ex As Exception
             End Try
 
@@ -240,6 +244,7 @@ Public Class frmRoomControl
         If F.SelectStatus = True Then
             DepId.Text = F.SelectValue
             SetControl(True)
+            btDelete.Enabled = HV
             HaveDIP()
         End If
         F.Dispose()

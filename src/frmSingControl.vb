@@ -61,6 +61,7 @@ Public Class frmSingControl
 
         Catch ex As Exception
             et.Rollback()
+            et.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub

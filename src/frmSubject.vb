@@ -36,11 +36,11 @@ Public Class frmSubject
                 SubTitel.Text = db.dr("SubTitel").ToString
 
                 CreditValue.Text = db.dr("CreditValue").ToString
-                PeriodPerWeek.Text = db.dr("PeriodPerWeek").ToString
                 TPeriod.Text = db.dr("TPeriod").ToString
                 ' Assigning TPeriod and PPeriod raises TextChanged, which recomputes PeriodPerWeek
-                ' as their sum, so a stored PeriodPerWeek can be replaced on screen.
+                ' as their sum, so the stored PeriodPerWeek is shown after them.
                 PPeriod.Text = db.dr("PPeriod").ToString
+                PeriodPerWeek.Text = db.dr("PeriodPerWeek").ToString
                 SubjectsName.Focus()
             Catch ex As Exception
 
@@ -114,6 +114,7 @@ Public Class frmSubject
             ' Any failing insert rolls back the whole transaction, so theory and practice rows are
             ' saved together or not at all.
             db.Rollback()
+            db.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             Exit Sub
         End Try
@@ -142,6 +143,7 @@ Public Class frmSubject
             db.closedb()
         Catch ex As Exception
             db.Rollback()
+            db.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             Exit Sub
         End Try
@@ -160,11 +162,13 @@ Public Class frmSubject
                 MessageBox.Show("ลบข้อมูลเรียบร้อยแล้ว", "แจ้งให้ทราบ", MessageBoxButtons.OK)
                 HaveRows()
             Else
+                db.Rollback()
                 MessageBox.Show("ถูกยกเลิกโดยผู้ใช้งาน", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             End If
             db.closedb()
         Catch ex As Exception
             db.Rollback()
+            db.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             Exit Sub
         End Try

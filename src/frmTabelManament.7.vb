@@ -16,7 +16,7 @@ Partial Public Class frmTabelManament
         Dim SourceFile As String
         Dim TargetFile As String
         SourceFile = Application.StartupPath & "\ORGTeacher.Tem"
-        TargetFile = "c:\ORGTeacher.xlsx"
+        TargetFile = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ORGTeacher.xlsx"
         ' The template in the startup folder is copied over the target every run, so each export
         ' starts from a clean template.
         System.IO.File.Copy(SourceFile, TargetFile, True)
@@ -25,12 +25,14 @@ Partial Public Class frmTabelManament
         Dim ObjReport As Excel.Workbook
         Dim WKS As Excel.Worksheet
 
-        ObjReport = ObjApp.Workbooks.Open("c:\ORGTeacher.xlsx",
+        ObjReport = ObjApp.Workbooks.Open(TargetFile,
                         Type.Missing, Type.Missing, Type.Missing,
                         Type.Missing, Type.Missing, Type.Missing,
                         Type.Missing, Type.Missing, Type.Missing,
                         Type.Missing, Type.Missing, Type.Missing, Type.Missing)
 
+        ' The workbook is saved only when every sheet was filled; Excel is quit either way.
+        Try
         For i = 0 To ListView2.Items.Count - 1
             ' A pink back colour is what marks a teacher as selected for export.
             If ListView2.Items(i).BackColor = Color.Pink Then
@@ -258,7 +260,7 @@ Partial Public Class frmTabelManament
                 WKS.Cells(9, 2) = ListView2.Items(i).SubItems(6).Text
 
                 ' The signature names go in parentheses on row 33, in columns 1, 3, 9 and 13.
-                WKS.Cells(33, 1) = "(" & ListView2.Items(i).SubItems(4).Text & ")"
+                WKS.Cells(33, 1) = "(" & ListView2.Items(i).SubItems(5).Text & ")"
                 WKS.Cells(33, 3) = "(" & Sman1 & ")"
                 WKS.Cells(33, 9) = "(" & Sman2 & ")"
                 WKS.Cells(33, 13) = "(" & Sman3 & ")"
@@ -311,11 +313,16 @@ Partial Public Class frmTabelManament
             End If
         Next
         ' The workbook is closed and Excel is quit before the COM references are released.
-        ObjReport.Close()
+        ObjReport.Close(True)
+        Catch
+        ObjReport.Close(False)
+        Throw
+        Finally
         ObjApp.Quit()
         releaseObject(ObjApp)
         releaseObject(ObjReport)
         releaseObject(WKS)
+        End Try
     End Sub
 
 End Class

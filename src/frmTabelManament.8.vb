@@ -6,11 +6,11 @@ Partial Public Class frmTabelManament
 
     Sub DupTableStudent()
         Dim objFileCopy As String = Application.StartupPath & "\ORGStudent.Tem"
-        Dim objFileNew As String = "c:\ORGStudent.xlsx"
+        Dim objFileNew As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ORGStudent.xlsx"
         ' Any earlier output file is overwritten, so each run starts again from the template.
         System.IO.File.Copy(objFileCopy, objFileNew, True)
         Dim Ex As Excel.Application = New Excel.ApplicationClass
-        Dim book As Excel.Workbook = Ex.Workbooks.Open("c:\ORGStudent.xlsx")
+        Dim book As Excel.Workbook = Ex.Workbooks.Open(objFileNew)
         Dim sheet As Excel.Worksheet
         Dim acValue1, acValue2 As String
         Dim sClass As String
@@ -19,6 +19,8 @@ Partial Public Class frmTabelManament
         Dim sPnoname As String
         Dim sClassRangeFirse As Integer
         Dim inum As Integer
+        ' The workbook is saved only when every sheet was filled; Excel is quit either way.
+        Try
         For a = 0 To ListView3.Items.Count - 1
             ' Only rows highlighted in pink are exported. Each one gets its own sheet copied from
             ' the template.
@@ -303,13 +305,17 @@ Partial Public Class frmTabelManament
 
             End If
         Next
-        book.Close()
-
+        book.Close(True)
+        Catch
+        book.Close(False)
+        Throw
+        Finally
         ' Excel is quit after the workbook is closed, before the references are released.
         Ex.Quit()
         releaseObject(Ex)
         releaseObject(book)
         releaseObject(sheet)
+        End Try
 
     End Sub
 End Class

@@ -12,10 +12,10 @@ Partial Class frmTabelManament
     Sub DupTableRoom()
 
         Dim MS As String = Application.StartupPath & "\ORGRoom.Tem"
-        Dim DS As String = "c:\ORGRoom.xlsx"
+        Dim DS As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ORGRoom.xlsx"
 
         ' Overwrite is True, so each run starts again from the template and earlier output is
-        ' lost. The copy throws while c:\ORGRoom.xlsx is held open by another process.
+        ' lost. The copy throws while ORGRoom.xlsx is held open by another process.
         System.IO.File.Copy(MS, DS, True)
 
         Dim objApp As New Excel.Application
@@ -23,8 +23,10 @@ Partial Class frmTabelManament
         Dim objSheets As Excel.Sheets
         Dim objSheet As Excel.Worksheet
 
-        objBook = objApp.Workbooks.Open("c:\ORGRoom.xlsx")
+        objBook = objApp.Workbooks.Open(DS)
         Dim i As Integer = 0
+        ' The workbook is saved only when every sheet was filled; Excel is quit either way.
+        Try
         For i = 0 To ListView1.Items.Count - 1
             If ListView1.Items(i).BackColor = Color.Pink Then
                 lblStatus.Text = ListView1.Items(i).SubItems(1).Text
@@ -320,12 +322,17 @@ Partial Class frmTabelManament
 
         Next
 
-        objBook.Close()
+        objBook.Close(True)
+        Catch
+        objBook.Close(False)
+        Throw
+        Finally
         objApp.Quit()
 
         releaseObject(objApp)
         releaseObject(objBook)
         releaseObject(objSheet)
+        End Try
 
     End Sub
 

@@ -93,6 +93,7 @@ Public Class frmTeacherControl
             cmdd.closedb()
         Catch ex As Exception
             cmdd.Rollback()
+            cmdd.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
 
@@ -123,6 +124,7 @@ Public Class frmTeacherControl
             cmdd.closedb()
         Catch ex As Exception
             cmdd.Rollback()
+            cmdd.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
 
@@ -144,11 +146,13 @@ Public Class frmTeacherControl
                 ' and disables Delete.
                 HaveRows()
             Else
+                cmdd.Rollback()
                 MessageBox.Show("ถูกยกเลิกโดยผู้ใช้งาน", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             End If
             cmdd.closedb()
         Catch ex As Exception
             cmdd.Rollback()
+            cmdd.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -244,6 +248,7 @@ Public Class frmTeacherControl
         If frmlist.SelectStatus = True Then
             Me.DepId.Text = frmlist.SelectValue
             SetControl(True)
+            btDelete.Enabled = HV
             Havedep()
         End If
 

@@ -90,7 +90,6 @@ Public Class frmTeacherSummary
             Try
                 DepName.Text = cls.dr("DepName").ToString
                 cls.closedb()
-                ' The list reloads only when the code matches a department.
                 Call LoadData()
 
             Catch ex As Exception
@@ -99,6 +98,7 @@ Public Class frmTeacherSummary
         Else
             DepName.Text = ""
             cls.closedb()
+            Call LoadData()
 
         End If
 

@@ -109,6 +109,7 @@ Partial Class frmUserControl
         Me.Pass_word.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
         Me.Pass_word.Location = New System.Drawing.Point(110, 138)
         Me.Pass_word.Name = "Pass_word"
+        Me.Pass_word.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.Pass_word.Size = New System.Drawing.Size(162, 26)
         Me.Pass_word.TabIndex = 10
         '
@@ -162,6 +163,7 @@ Partial Class frmUserControl
         Me.TryPass_word.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
         Me.TryPass_word.Location = New System.Drawing.Point(110, 170)
         Me.TryPass_word.Name = "TryPass_word"
+        Me.TryPass_word.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.TryPass_word.Size = New System.Drawing.Size(162, 26)
         Me.TryPass_word.TabIndex = 11
         '

@@ -73,6 +73,7 @@ Public Class frmUserControl
             dbc.closedb()
         Catch ex As Exception
             dbc.Rollback()
+            dbc.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
 
@@ -98,6 +99,7 @@ Public Class frmUserControl
             If ret = Windows.Forms.DialogResult.Yes Then
                 dbc.Commit()
                 MessageBox.Show("บันทึกข้อมูลเรียบร้อยแล้ว", "แจ้งให้ทราบ", MessageBoxButtons.OK)
+                HaveRows()
             Else
                 dbc.Rollback()
                 MessageBox.Show("ถูกยกเลิกโดยผู้ใช้งาน", "แจ้งให้ทราบ", MessageBoxButtons.OK)
@@ -105,6 +107,7 @@ Public Class frmUserControl
             dbc.closedb()
         Catch ex As Exception
             dbc.Rollback()
+            dbc.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
@@ -125,16 +128,22 @@ Public Class frmUserControl
                 MessageBox.Show("ลบข้อมูลเรียบร้อยแล้ว", "แจ้งให้ทราบ", MessageBoxButtons.OK)
                 HaveRows()
             Else
+                dbc.Rollback()
                 MessageBox.Show("ถูกยกเลิกโดยผู้ใช้งาน", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             End If
             dbc.closedb()
         Catch ex As Exception
             dbc.Rollback()
+            dbc.closedb()
             MessageBox.Show("พบข้อผิดพลาดไม่สามารถดำเนินการได้ โปรดตรวจสอบข้อมูล ก่อนลองอีกครั้งหรือ แจ้งเจ้าหน้าที่", "แจ้งให้ทราบ", MessageBoxButtons.OK)
         End Try
     End Sub
     Private Sub btOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btOk.Click
         If User_name.Text = "" Then
+            MessageBox.Show("ไม่สามารถดำเนินการต่อได้ เนื่องจากข้อมูลในการบันทึกไม่สมบูรณ์ครบถ้วน โปรดตรวจสอบและลองอีกครั้ง", "แจ้งให้ทราบ", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        If Pass_word.Text <> TryPass_word.Text And (HV = False Or Pass_word.Text <> oldpassword) Then
             MessageBox.Show("ไม่สามารถดำเนินการต่อได้ เนื่องจากข้อมูลในการบันทึกไม่สมบูรณ์ครบถ้วน โปรดตรวจสอบและลองอีกครั้ง", "แจ้งให้ทราบ", MessageBoxButtons.OK)
             Exit Sub
         End If
@@ -159,7 +168,7 @@ Public Class frmUserControl
     End Sub
 
     Private Sub CusId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles User_name.TextChanged
-        HaveRows()
+        If Not User_name.Focused Then HaveRows()
 
     End Sub
 
@@ -224,7 +233,7 @@ Public Class frmUserControl
             Try
                 DepName.Text = dbc.dr.Item("DepName").ToString()
 
-                DepName.Focus()
+                If Not DepId.Focused Then DepName.Focus()
             Catch ex As Exception
 
             End Try

@@ -31,9 +31,10 @@ Namespace Global.Microsoft.Office.Interop.Excel
             Worksheets = New Sheets(book)
         End Sub
 
-        ' Excel asks whether to save the changes; this answers Save, to the file it was opened from.
-        Public Sub Close()
-            Book.Save()
+        ' Without SaveChanges, Excel asks whether to save, and a hidden Excel has no one to answer:
+        ' the changes are kept, in the file it was opened from, only when SaveChanges is True.
+        Public Sub Close(Optional ByVal SaveChanges As Object = Nothing)
+            If SaveChanges IsNot Nothing AndAlso CBool(SaveChanges) Then Book.Save()
             Book.Dispose()
         End Sub
     End Class

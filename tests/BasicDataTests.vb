@@ -108,6 +108,16 @@ Public Class BasicDataTests
         f.btOk.PerformClick()
         Assert.Equal("คอมพิวเตอร์(ท)|2", Scalar("SELECT SubjectsName || '|' || PeriodPerWeek FROM tb_subject WHERE SubId='2204-2101'"))
         Assert.Equal("คอมพิวเตอร์(ป)|3", Scalar("SELECT SubjectsName || '|' || PeriodPerWeek FROM tb_subject WHERE SubId='2204-2101.'"))
+        ' The theory row is shown and saved again with its own periods, not theory plus practice.
+        Dim again As New frmSubject
+        again.Show()
+        Answer("#0")
+        again.btSelect.PerformClick()
+        Assert.Equal("2204-2101|2", again.SubId.Text & "|" & again.PeriodPerWeek.Text)
+        Answer("Yes", "OK")
+        again.btOk.PerformClick()
+        Assert.Equal("2", Scalar("SELECT PeriodPerWeek FROM tb_subject WHERE SubId='2204-2101'"))
+        again.Close()
 
         Dim list As New frmSubjectList
         list.Show()
@@ -184,6 +194,56 @@ Public Class BasicDataTests
         Assert.Equal("สมศรี ใจดี", config.SaveFullname)
         Assert.False(config.SaveIsadmin)
         login.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PasswordIsMaskedAndMustMatchItsConfirmation()
+        NewDatabase()
+        Dim f As New frmUserControl
+        f.Show()
+        f.User_name.Text = "somsri"
+        PressEnter(f.User_name)
+        f.Pass_word.Text = "pw"
+        f.TryPass_word.Text = "wp"
+        Answer("OK")
+        f.btOk.PerformClick()
+        Assert.Null(Scalar("SELECT User_name FROM tb_userlist WHERE User_name='somsri'"))
+        Assert.Contains(Refused, Shown.Last())
+
+        f.User_name.Text = "admin"
+        PressEnter(f.User_name)
+        Assert.Equal("*"c, f.Pass_word.PasswordChar)
+        Assert.Equal("*"c, f.TryPass_word.PasswordChar)
+        f.Pass_word.Text = "new"
+        Answer("OK")
+        f.btOk.PerformClick()
+        Assert.Contains(Refused, Shown.Last())
+        ' A confirmed change is saved, and a second one right after it is saved too.
+        f.TryPass_word.Text = "new"
+        Answer("Yes", "OK")
+        f.btOk.PerformClick()
+        f.Pass_word.Text = "newer"
+        f.TryPass_word.Text = "newer"
+        Answer("Yes", "OK")
+        f.btOk.PerformClick()
+        Assert.Equal("newer", Scalar("SELECT Pass_word FROM tb_userlist WHERE User_name='admin'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TypingAUserNameLooksUpOnlyTheWholeName()
+        NewDatabase("INSERT INTO tb_userlist VALUES ('ad', 'x', 'ผู้ใช้สั้น', '01', 'False')")
+        Dim f As New frmUserControl
+        f.Show()
+        f.Activate()
+        f.User_name.Focus()
+        For Each c As Char In "admin"
+            f.User_name.AppendText(c)
+        Next
+        Assert.True(f.User_name.Focused)
+        PressEnter(f.User_name)
+        Assert.Equal("ผู้ดูแลระบบ", f.Full_name.Text)
+        f.Close()
     End Sub
 
     <Fact>

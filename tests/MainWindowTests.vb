@@ -47,17 +47,61 @@ Public Class MainWindowTests
         Assert.False(db.ErrorStarus)
         Assert.Contains(Shown, Function(s) s.Contains("ไม่สามารถบันทึกข้อมูลตามที่ต้องการได้"))
         Assert.Null(Scalar("SELECT DepId FROM tb_department WHERE DepId='03'"))
+
+        ' A failure before the transaction began does not undo it.
+        db = New ClsCommand
+        db.ExcData("INSERT INTO tb_department(DepId) VALUES ('01')")
+        db.TRRun()
+        db.ExcData("INSERT INTO tb_department(DepId) VALUES ('04')")
+        db.Commit()
+        db.closedb()
+        Assert.Equal("04", Scalar("SELECT DepId FROM tb_department WHERE DepId='04'"))
+    End Sub
+
+    <Fact>
+    Public Sub EachImageStatementBindsOnlyItsOwnFile()
+        NewDatabase()
+        Dim db As New ClsCommand
+        Dim sql As String = "UPDATE tb_department SET DepRemark=? WHERE DepId='01'"
+        Dim files = Enumerable.Range(1, 3).Select(Function(n)
+                                                      Dim file As String = IO.Path.GetTempFileName()
+                                                      IO.File.WriteAllBytes(file, New Byte(n - 1) {})
+                                                      Return file
+                                                  End Function).ToArray()
+        db.ExcData2(sql, files(0))
+        db.ExcData2(sql, files(1))
+        Assert.Equal("2", Scalar("SELECT length(DepRemark) FROM tb_department"))
+        db.ExcData3(sql, files(2))
+        Assert.Equal("3", Scalar("SELECT length(DepRemark) FROM tb_department"))
+        db.closedb()
+    End Sub
+
+    <Fact>
+    Public Sub FormatHelpersGiveWhatTheirNamesSay()
+        Dim f As New formatData
+        Assert.Equal("2014/03/19", f.dtformatYYYYMMdd(New Date(2014, 3, 19)))
+        Assert.Equal("ORGTeacher", f.FileNameWithoutExtension(IO.Path.Combine("work", "ORGTeacher.xlsx")))
+        Assert.True(f.KeyNo(Nothing, New KeyPressEventArgs("7"c), False))
+        Assert.False(f.KeyNo(Nothing, New KeyPressEventArgs("x"c), False))
     End Sub
 
     <Fact>
     Public Sub ClearingTheTermEmptiesItsPeriodsAfterTheQuestionAndThePasswordBox()
         NewDatabase("INSERT INTO tb_planner(onTerm, SubId, P1, R1, P2, R2) VALUES ('" & Term & "', 'S1', 'A1', 'R101', 'B2', 'R101'), ('1/2557', 'S2', 'A1', 'R101', '', '')")
         config.SetOnterm = Term
+        config.username = "admin"
         Dim main As New MDIControlTable
         Answer("No", "OK")
         main.mnuCancelTable.PerformClick()
         Assert.Equal("A1", Scalar("SELECT P1 FROM tb_planner WHERE SubId='S1'"))
-        Answer("Yes", "=", "OK")
+        ' An empty or wrong password clears nothing, and says so.
+        For Each wrong As String In New String() {"=", "=wrong"}
+            Answer("Yes", wrong, "OK")
+            main.mnuCancelTable.PerformClick()
+            Assert.Equal("A1", Scalar("SELECT P1 FROM tb_planner WHERE SubId='S1'"))
+            Assert.Equal("ชื่อผู้ใช้งานหรือรหัสผ่านไม่ถูกต้อง", Shown.Last().Split("|"c)(1))
+        Next
+        Answer("Yes", "=admin", "OK")
         main.mnuCancelTable.PerformClick()
         Assert.Equal("|||", Scalar("SELECT P1 || '|' || R1 || '|' || P2 || '|' || R2 FROM tb_planner WHERE SubId='S1'"))
         Assert.Equal("A1", Scalar("SELECT P1 FROM tb_planner WHERE SubId='S2'"))

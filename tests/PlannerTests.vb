@@ -88,6 +88,53 @@ Public Class PlannerTests
     End Sub
 
     <Fact>
+    Public Sub ReassignActsOnTheSelectedRowAfterASortAndNotWhenThePickerIsClosed()
+        Dim f = OpenPlanner()
+        AddPlan(f, "G1", "T01", "S1")
+        AddPlan(f, "G2", "T02", "S0")
+        Choose(f.ListView1, 0, False)
+        f.mnuSort3.PerformClick()
+        Answer("#2", "Yes", "OK")
+        f.mnuChangeT.PerformClick()
+        Assert.Equal("S0=T02,S1=T09", Scalar("SELECT group_concat(SubId || '=' || Tid) FROM (SELECT * FROM tb_planner ORDER BY SubId)"))
+
+        ' Closing the picker leaves the row's teacher and group as they are.
+        Choose(f.ListView1, 0, False)
+        Answer("#-1", "Yes", "OK")
+        f.mnuChangeT.PerformClick()
+        Answers.Clear()
+        Answer("#-1", "Yes", "OK")
+        f.mnuchangeS.PerformClick()
+        Assert.Equal("S0=G2/T02", Scalar("SELECT SubId || '=' || GId || '/' || Tid FROM tb_planner WHERE SubId='S0'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnIdEditedAfterItsLookupIsRefusedAndABlankPeriodCountsAsNone()
+        Dim f = OpenPlanner()
+        f.GId.Text = "G1"
+        PressEnter(f.GId)
+        f.Tid.Text = "T01"
+        PressEnter(f.Tid)
+        f.SubId.Text = "S1"
+        For Each edit As Action In New Action() {Sub() f.GId.Text = "GX", Sub() f.Tid.Text = "TX"}
+            edit()
+            Answer("OK")
+            f.btAdd.PerformClick()
+            Assert.Equal("0", Scalar("SELECT count(*) FROM tb_planner"))
+            Assert.Contains("รายการไม่ถูกต้อง", Shown.Last())
+            f.GId.Text = "G1"
+            PressEnter(f.GId)
+        Next
+
+        Scalar("INSERT INTO tb_planner(onTerm, SubId, PeriodPerWeek) VALUES ('" & Term & "', 'S1', ''), ('" & Term & "', 'S0', '2')")
+        f.LoadData()
+        Assert.Equal("S1,S0,", Column(f, 3))
+        Assert.Equal(",2,2", Column(f, 6))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TeacherListShowsOnlyTheUsersDepartmentWhenAsked()
         NewDatabase("INSERT INTO tb_teacher(Tid, TFullname, DepId) VALUES ('T01', 'ครูก', '01'), ('T09', 'ครูนอกแผนก', '02')")
         config.SaveDepId = "01"

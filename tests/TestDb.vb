@@ -123,17 +123,17 @@ End Module
 Public Module Exports
     ''' <summary>
     ''' The exports read their templates from Application.StartupPath, which under the test host is
-    ''' the host's own folder, so the built templates are put there; and they write c:\ names, which
-    ''' land in a folder named c: in the working folder.
+    ''' the host's own folder, so the built templates are put there; they write to the user's
+    ''' documents folder, where an earlier run's output is deleted first.
     ''' </summary>
     Public Sub PrepareExport()
         For Each template As String In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.Tem")
             IO.File.Copy(template, IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(template)), True)
+            IO.File.Delete(OutputFile(IO.Path.GetFileNameWithoutExtension(template) & ".xlsx"))
         Next
-        IO.Directory.CreateDirectory(IO.Path.Combine(Environment.CurrentDirectory, "c:"))
     End Sub
 
     Public Function OutputFile(ByVal name As String) As String
-        Return IO.Path.Combine(Environment.CurrentDirectory, "c:", name)
+        Return IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), name)
     End Function
 End Module

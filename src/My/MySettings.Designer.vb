@@ -39,6 +39,24 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("root")> _
+        Public ReadOnly Property ConfigUser() As String
+            Get
+                Return CType(Me("ConfigUser"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("root")> _
+        Public ReadOnly Property ConfigPassword() As String
+            Get
+                Return CType(Me("ConfigPassword"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
