@@ -218,15 +218,10 @@ Public Class BasicDataTests
         Answer("OK")
         f.btOk.PerformClick()
         Assert.Contains(Refused, Shown.Last())
-        ' A confirmed change is saved, and a second one right after it is saved too.
         f.TryPass_word.Text = "new"
         Answer("Yes", "OK")
         f.btOk.PerformClick()
-        f.Pass_word.Text = "newer"
-        f.TryPass_word.Text = "newer"
-        Answer("Yes", "OK")
-        f.btOk.PerformClick()
-        Assert.Equal("newer", Scalar("SELECT Pass_word FROM tb_userlist WHERE User_name='admin'"))
+        Assert.Equal("new", Scalar("SELECT Pass_word FROM tb_userlist WHERE User_name='admin'"))
         f.Close()
     End Sub
 

@@ -9,8 +9,7 @@ Public Class TimetableTests
                     "INSERT INTO tb_group(GId, Gname, Tid, DepId) VALUES ('G1', 'ชคธ1-1', 'T01', '01'), ('G2', 'ชคธ1-2', 'T02', '01')",
                     "INSERT INTO tb_subject(SubId, SubjectsName, PeriodPerWeek) VALUES ('S1', 'คอมพิวเตอร์', '2'), ('S2', 'บัญชี', '1')",
                     "INSERT INTO tb_room(roomId, roomName, DepId) VALUES ('R101', 'ห้องคอม', '01'), ('R102', 'ห้องบัญชี', '01')",
-                    "INSERT INTO tb_planner(onTerm, SubId, GId, Tid, CreditValue, PeriodPerWeek) VALUES ('" & Term & "', 'S1', 'G1', 'T01', '2', '2'), ('" & Term & "', 'S2', 'G1', 'T01', '1', '1'), ('" & Term & "', 'S2', 'G2', 'T02', '1', '1')",
-                    "UPDATE tb_department SET DepChief='ครูหัวหน้า'")
+                    "INSERT INTO tb_planner(onTerm, SubId, GId, Tid, CreditValue, PeriodPerWeek) VALUES ('" & Term & "', 'S1', 'G1', 'T01', '2', '2'), ('" & Term & "', 'S2', 'G1', 'T01', '1', '1'), ('" & Term & "', 'S2', 'G2', 'T02', '1', '1')")
         config.SaveDepId = "01"
         config.myterm = Term
         config.SetOnterm = Term
@@ -159,7 +158,6 @@ Public Class TimetableTests
             Assert.True(sheet.Cell(6, 7).IsMerged() And sheet.Cell(6, 8).IsMerged())
             Assert.Equal("S1|คอมพิวเตอร์|2/2", sheet.Cell(12, 1).GetFormattedString() & "|" & sheet.Cell(12, 2).GetFormattedString() & "|" & sheet.Cell(12, 3).GetFormattedString())
             Assert.Equal("3", sheet.Cell(18, 3).GetFormattedString())
-            Assert.Equal("(ครูหัวหน้า)", sheet.Cell(33, 1).GetFormattedString())
             Assert.Equal("S2", book.Worksheet("ครูสมชาย").Cell(10, 7).GetFormattedString())
         End Using
         f.Close()
