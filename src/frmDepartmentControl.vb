@@ -157,8 +157,7 @@ Public Class frmDepartmentControl
     End Sub
 
     Private Sub CusId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DepId.KeyPress
-        ' 13 is the Enter key.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             ' The buttons are enabled before the lookup so that HaveRows can then disable delete
             ' again when the code is new.
             Call SetControl(True)
@@ -208,13 +207,13 @@ Public Class frmDepartmentControl
     End Sub
 
     Private Sub DepName_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DepName.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DepChief.Focus()
         End If
     End Sub
 
     Private Sub DepChief_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DepChief.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DepRemark.Focus()
         End If
     End Sub

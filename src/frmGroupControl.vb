@@ -181,7 +181,7 @@ Public Class frmGroupControl
     ''' Enter (character 13) runs the same lookup as leaving the field.
     ''' </summary>
     Private Sub CusId_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GId.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             SetControl(True)
             HaveRows()
 
@@ -242,13 +242,13 @@ Public Class frmGroupControl
     ''' Enter moves on to the department code.
     ''' </summary>
     Private Sub DepName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Gname.KeyPress
-        If (Asc(e.KeyChar) = 13) Then
+        If (Asc(e.KeyChar) = Keys.Enter) Then
             DepId.Focus()
         End If
     End Sub
 
     Private Sub DepChief_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DepId.KeyPress
-        If (Asc(e.KeyChar) = 13) Then
+        If (Asc(e.KeyChar) = Keys.Enter) Then
             Havedep()
             Tid.Focus()
         End If
@@ -332,7 +332,7 @@ Public Class frmGroupControl
     End Sub
 
     Private Sub Tid_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tid.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Havetacher()
         End If
     End Sub

@@ -122,8 +122,7 @@ Public Class frmPlanner
         db.closedb()
     End Sub
     Private Sub GId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GId.KeyPress
-        ' 13 is the Enter key.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             LoadGroup()
         End If
     End Sub
@@ -155,7 +154,7 @@ Public Class frmPlanner
     End Sub
 
     Private Sub Tid_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tid.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             LoadTeacher()
         End If
     End Sub
@@ -170,7 +169,7 @@ Public Class frmPlanner
     End Sub
 
     Private Sub SubId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubId.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             LoadSubject()
         End If
     End Sub

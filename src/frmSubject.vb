@@ -188,7 +188,7 @@ Public Class frmSubject
     End Sub
 
     Private Sub CusId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubId.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             ' Enables the buttons first so HaveRows can then set btDelete from whether the row
             ' exists.
             SetControl(True)
@@ -238,13 +238,13 @@ Public Class frmSubject
     End Sub
 
     Private Sub DepName_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubjectsName.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             SubTitel.Focus()
         End If
     End Sub
 
     Private Sub DepChief_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubTitel.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             CreditValue.Focus()
         End If
     End Sub

@@ -80,7 +80,7 @@ Public Class frmSubjectList
     End Sub
 
     Private Sub txtData_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtData.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Call LoadData()
         End If
     End Sub

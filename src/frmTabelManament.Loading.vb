@@ -353,7 +353,7 @@ Partial Public Class frmTabelManament
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Me.Label1.Capture = False
             Dim m As Message = Message.Create(Me.Label1.Handle, WM_NCLBUTTONDOWN, _
-            New IntPtr(2), IntPtr.Zero)
+            New IntPtr(HTCAPTION), IntPtr.Zero)
             Me.DefWndProc(m)
         End If
         '------------------------------------
@@ -440,10 +440,10 @@ Partial Public Class frmTabelManament
             ' Mouse capture is released first. Otherwise the label keeps the mouse and the window
             ' move started by the next message receives no mouse input.
             Me.lblP1.Capture = False
-            ' A wParam of 2 is HTCAPTION, so the default window procedure treats this press as one
+            ' A wParam of HTCAPTION makes the default window procedure treat this press as one
             ' on the title bar and moves the whole form.
             Dim m As Message = Message.Create(Me.lblP1.Handle, WM_NCLBUTTONDOWN, _
-            New IntPtr(2), IntPtr.Zero)
+            New IntPtr(HTCAPTION), IntPtr.Zero)
             Me.DefWndProc(m)
         End If
 

@@ -14,7 +14,7 @@ Partial Public Class frmTabelManament
             lblP2.Capture = False
 
 
-            Dim msg As Message = Message.Create(lblP2.Handle, WM_NCLBUTTONDOWN, New IntPtr(2), IntPtr.Zero)
+            Dim msg As Message = Message.Create(lblP2.Handle, WM_NCLBUTTONDOWN, New IntPtr(HTCAPTION), IntPtr.Zero)
 
 
             Me.DefWndProc(msg)
@@ -40,7 +40,7 @@ Partial Public Class frmTabelManament
             lblP3.Capture = False
 
 
-            Dim msg As Message = Message.Create(lblP3.Handle, WM_NCLBUTTONDOWN, New IntPtr(2), IntPtr.Zero)
+            Dim msg As Message = Message.Create(lblP3.Handle, WM_NCLBUTTONDOWN, New IntPtr(HTCAPTION), IntPtr.Zero)
 
 
             Me.DefWndProc(msg)
@@ -63,7 +63,7 @@ Partial Public Class frmTabelManament
             lblP4.Capture = False
 
 
-            Dim msg As Message = Message.Create(lblP4.Handle, WM_NCLBUTTONDOWN, New IntPtr(2), IntPtr.Zero)
+            Dim msg As Message = Message.Create(lblP4.Handle, WM_NCLBUTTONDOWN, New IntPtr(HTCAPTION), IntPtr.Zero)
 
 
             Me.DefWndProc(msg)
@@ -86,7 +86,7 @@ Partial Public Class frmTabelManament
             lblP5.Capture = False
 
 
-            Dim msg As Message = Message.Create(lblP5.Handle, WM_NCLBUTTONDOWN, New IntPtr(2), IntPtr.Zero)
+            Dim msg As Message = Message.Create(lblP5.Handle, WM_NCLBUTTONDOWN, New IntPtr(HTCAPTION), IntPtr.Zero)
 
 
             Me.DefWndProc(msg)
@@ -109,7 +109,7 @@ Partial Public Class frmTabelManament
             lblP6.Capture = False
 
 
-            Dim msg As Message = Message.Create(lblP6.Handle, WM_NCLBUTTONDOWN, New IntPtr(2), IntPtr.Zero)
+            Dim msg As Message = Message.Create(lblP6.Handle, WM_NCLBUTTONDOWN, New IntPtr(HTCAPTION), IntPtr.Zero)
 
 
             Me.DefWndProc(msg)

@@ -174,8 +174,7 @@ Public Class frmTeacherControl
     End Sub
 
     Private Sub CusId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tid.KeyPress
-        ' 13 is the carriage return sent by the Enter key.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             SetControl(True)
             HaveRows()
         End If
@@ -230,14 +229,14 @@ Public Class frmTeacherControl
     End Sub
 
     Private Sub DepName_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TFullname.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.TNickname.Focus()
         End If
 
     End Sub
 
     Private Sub DepChief_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TNickname.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.DepId.Focus()
         End If
     End Sub
@@ -281,7 +280,7 @@ Public Class frmTeacherControl
     End Sub
 
     Private Sub DepId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DepId.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             ' Only Enter or the picker refreshes the department name; typing alone leaves it
             ' unchanged.
             Havedep()

@@ -105,7 +105,7 @@ Public Class frmTeacherSummary
     End Sub
 
     Private Sub DepId_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles DepId.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Call HaveDep()
         End If
 
