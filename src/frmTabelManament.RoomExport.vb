@@ -11,19 +11,18 @@ Partial Class frmTabelManament
     ''' </summary>
     Sub DupTableRoom()
 
-        Dim MS As String = Application.StartupPath & "\ORGRoom.Tem"
-        Dim DS As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ORGRoom.xlsx"
+        Dim SourceFile As String = Application.StartupPath & "\ORGRoom.Tem"
+        Dim TargetFile As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ORGRoom.xlsx"
 
         ' Overwrite is True, so each run starts again from the template and earlier output is
         ' lost. The copy throws while ORGRoom.xlsx is held open by another process.
-        System.IO.File.Copy(MS, DS, True)
+        System.IO.File.Copy(SourceFile, TargetFile, True)
 
         Dim objApp As New Excel.Application
         Dim objBook As Excel.Workbook
-        Dim objSheets As Excel.Sheets
         Dim objSheet As Excel.Worksheet
 
-        objBook = objApp.Workbooks.Open(DS)
+        objBook = objApp.Workbooks.Open(TargetFile)
         Dim i As Integer = 0
         ' The workbook is saved only when every sheet was filled; Excel is quit either way.
         Try
@@ -51,11 +50,7 @@ Partial Class frmTabelManament
                 objSheet = objBook.Worksheets(ListView1.Items(i).SubItems(1).Text)
 
 
-                Dim rows = 2
-                Dim sMaNo As String = ListView1.Items(i).SubItems(3).Text
-                Dim sCourseMS As String = ""
-                Dim IndexR1 As String = ""
-                Dim IndexR2 As String = ""
+                Dim depName As String = ListView1.Items(i).SubItems(3).Text
 
                 Dim iRow As Integer = 6
                 Dim iCol As Integer = 7
@@ -64,21 +59,6 @@ Partial Class frmTabelManament
 
                 Dim tm1 As TimeItem
                 Dim tm2 As TimeItem
-
-                Dim tm3 As TimeItem
-                Dim tm4 As TimeItem
-
-                Dim tm5 As TimeItem
-                Dim tm6 As TimeItem
-
-                Dim tm7 As TimeItem
-                Dim tm8 As TimeItem
-
-                Dim tm9 As TimeItem
-                Dim tm10 As TimeItem
-
-                Dim tm11 As TimeItem
-                Dim tm12 As TimeItem
 
                 ' Slot n of day A sits in column n + 6, rows 6 to 9 (SNo, SName, CNo, RNo). Each
                 ' pass compares slot n with slot n + 1, so slots 1 to 9 are all read. Example: A3
@@ -104,15 +84,14 @@ Partial Class frmTabelManament
                 ' Each later day repeats this layout four rows lower: B from row 10, C 14, D 18, E
                 ' 22, F 26.
                 iRow = 10
-                iCol = 7
                 For iCol = 7 To 14
                     sSymbol1 = "B" & iCol - 6
                     sSymbol2 = "B" & iCol - 5
 
-                    tm3 = Panel1.Controls(sSymbol1)
-                    tm4 = Panel1.Controls(sSymbol2)
+                    tm1 = Panel1.Controls(sSymbol1)
+                    tm2 = Panel1.Controls(sSymbol2)
 
-                    If tm3.lblSNo.Text = tm4.lblSNo.Text And tm3.lblSNo.Text <> "" Then
+                    If tm1.lblSNo.Text = tm2.lblSNo.Text And tm1.lblSNo.Text <> "" Then
                         objSheet.Range(objSheet.Cells(iRow, iCol), objSheet.Cells(iRow, iCol + 1)).Merge()
                         objSheet.Range(objSheet.Cells(iRow + 1, iCol), objSheet.Cells(iRow + 1, iCol + 1)).Merge()
                         objSheet.Range(objSheet.Cells(iRow + 2, iCol), objSheet.Cells(iRow + 2, iCol + 1)).Merge()
@@ -121,15 +100,14 @@ Partial Class frmTabelManament
                 Next
 
                 iRow = 14
-                iCol = 7
                 For iCol = 7 To 14
                     sSymbol1 = "C" & iCol - 6
                     sSymbol2 = "C" & iCol - 5
 
-                    tm5 = Panel1.Controls(sSymbol1)
-                    tm6 = Panel1.Controls(sSymbol2)
+                    tm1 = Panel1.Controls(sSymbol1)
+                    tm2 = Panel1.Controls(sSymbol2)
 
-                    If tm5.lblSNo.Text = tm6.lblSNo.Text And tm5.lblSNo.Text <> "" Then
+                    If tm1.lblSNo.Text = tm2.lblSNo.Text And tm1.lblSNo.Text <> "" Then
                         objSheet.Range(objSheet.Cells(iRow, iCol), objSheet.Cells(iRow, iCol + 1)).Merge()
                         objSheet.Range(objSheet.Cells(iRow + 1, iCol), objSheet.Cells(iRow + 1, iCol + 1)).Merge()
                         objSheet.Range(objSheet.Cells(iRow + 2, iCol), objSheet.Cells(iRow + 2, iCol + 1)).Merge()
@@ -138,15 +116,14 @@ Partial Class frmTabelManament
                 Next
 
                 iRow = 18
-                iCol = 7
                 For iCol = 7 To 14
                     sSymbol1 = "D" & iCol - 6
                     sSymbol2 = "D" & iCol - 5
 
-                    tm7 = Panel1.Controls(sSymbol1)
-                    tm8 = Panel1.Controls(sSymbol2)
+                    tm1 = Panel1.Controls(sSymbol1)
+                    tm2 = Panel1.Controls(sSymbol2)
 
-                    If tm7.lblSNo.Text = tm8.lblSNo.Text And tm7.lblSNo.Text <> "" Then
+                    If tm1.lblSNo.Text = tm2.lblSNo.Text And tm1.lblSNo.Text <> "" Then
                         objSheet.Range(objSheet.Cells(iRow, iCol), objSheet.Cells(iRow, iCol + 1)).Merge()
                         objSheet.Range(objSheet.Cells(iRow + 1, iCol), objSheet.Cells(iRow + 1, iCol + 1)).Merge()
                         objSheet.Range(objSheet.Cells(iRow + 2, iCol), objSheet.Cells(iRow + 2, iCol + 1)).Merge()
@@ -155,15 +132,14 @@ Partial Class frmTabelManament
                 Next
 
                 iRow = 22
-                iCol = 7
                 For iCol = 7 To 14
                     sSymbol1 = "E" & iCol - 6
                     sSymbol2 = "E" & iCol - 5
 
-                    tm9 = Panel1.Controls(sSymbol1)
-                    tm10 = Panel1.Controls(sSymbol2)
+                    tm1 = Panel1.Controls(sSymbol1)
+                    tm2 = Panel1.Controls(sSymbol2)
 
-                    If tm9.lblSNo.Text = tm10.lblSNo.Text And tm9.lblSNo.Text <> "" Then
+                    If tm1.lblSNo.Text = tm2.lblSNo.Text And tm1.lblSNo.Text <> "" Then
                         objSheet.Range(objSheet.Cells(iRow, iCol), objSheet.Cells(iRow, iCol + 1)).Merge()
                         objSheet.Range(objSheet.Cells(iRow + 1, iCol), objSheet.Cells(iRow + 1, iCol + 1)).Merge()
                         objSheet.Range(objSheet.Cells(iRow + 2, iCol), objSheet.Cells(iRow + 2, iCol + 1)).Merge()
@@ -172,15 +148,14 @@ Partial Class frmTabelManament
                 Next
 
                 iRow = 26
-                iCol = 7
                 For iCol = 7 To 14
                     sSymbol1 = "F" & iCol - 6
                     sSymbol2 = "F" & iCol - 5
 
-                    tm11 = Panel1.Controls(sSymbol1)
-                    tm12 = Panel1.Controls(sSymbol2)
+                    tm1 = Panel1.Controls(sSymbol1)
+                    tm2 = Panel1.Controls(sSymbol2)
 
-                    If tm11.lblSNo.Text = tm12.lblSNo.Text And tm11.lblSNo.Text <> "" Then
+                    If tm1.lblSNo.Text = tm2.lblSNo.Text And tm1.lblSNo.Text <> "" Then
                         objSheet.Range(objSheet.Cells(iRow, iCol), objSheet.Cells(iRow, iCol + 1)).Merge()
                         objSheet.Range(objSheet.Cells(iRow + 1, iCol), objSheet.Cells(iRow + 1, iCol + 1)).Merge()
                         objSheet.Range(objSheet.Cells(iRow + 2, iCol), objSheet.Cells(iRow + 2, iCol + 1)).Merge()
@@ -192,7 +167,6 @@ Partial Class frmTabelManament
                 ' merged and no slot text is dropped by a merge. A slot with blank SNo leaves its
                 ' four cells as the template has them.
                 iRow = 6
-                iCol = 7
                 For iCol = 7 To 15
                     sSymbol1 = "A" & iCol - 6
                     tm1 = Panel1.Controls(sSymbol1)
@@ -206,7 +180,6 @@ Partial Class frmTabelManament
                     End If
                 Next
                 iRow = 10
-                iCol = 7
                 For iCol = 7 To 15
                     sSymbol1 = "B" & iCol - 6
                     tm1 = Panel1.Controls(sSymbol1)
@@ -220,7 +193,6 @@ Partial Class frmTabelManament
                     End If
                 Next
                 iRow = 14
-                iCol = 7
                 For iCol = 7 To 15
                     sSymbol1 = "C" & iCol - 6
                     tm1 = Panel1.Controls(sSymbol1)
@@ -234,7 +206,6 @@ Partial Class frmTabelManament
                     End If
                 Next
                 iRow = 18
-                iCol = 7
                 For iCol = 7 To 15
                     sSymbol1 = "D" & iCol - 6
                     tm1 = Panel1.Controls(sSymbol1)
@@ -248,7 +219,6 @@ Partial Class frmTabelManament
                     End If
                 Next
                 iRow = 22
-                iCol = 7
                 For iCol = 7 To 15
                     sSymbol1 = "E" & iCol - 6
                     tm1 = Panel1.Controls(sSymbol1)
@@ -262,7 +232,6 @@ Partial Class frmTabelManament
                     End If
                 Next
                 iRow = 26
-                iCol = 7
                 For iCol = 7 To 15
                     sSymbol1 = "F" & iCol - 6
                     tm1 = Panel1.Controls(sSymbol1)
@@ -279,7 +248,7 @@ Partial Class frmTabelManament
 
                 objSheet.Cells(3, 2) = "ตารางพื้นที่"
                 objSheet.Cells(4, 2) = "ภาคเรียนที่" & config.SetOnterm
-                objSheet.Cells(5, 2) = "แผนกวิชา" & sMaNo
+                objSheet.Cells(5, 2) = "แผนกวิชา" & depName
                 objSheet.Cells(7, 2) = ListView1.Items(i).SubItems(1).Text
                 objSheet.Cells(8, 2) = ListView1.Items(i).SubItems(2).Text
 
@@ -291,8 +260,7 @@ Partial Class frmTabelManament
 
                 objSheet.Cells(34, 1) = "หัวหน้าแผนกวิชา" & ListView1.Items(i).SubItems(3).Text
 
-                Dim RowFullPrice As Integer = 21
-                Dim RowScore As Integer = 12
+                Dim subjectRow As Integer = 12
 
                 Dim iSumCC As Integer = 0
                 Dim iSumS As Integer = 0
@@ -303,12 +271,12 @@ Partial Class frmTabelManament
                 ' hold 17 subjects. An 18th lands on row 29, which the total below then
                 ' overwrites, and from the 22nd on the list writes over the signature row 33.
                 For icc = 0 To ListView4.Items.Count - 1
-                    objSheet.Cells(RowScore, 1) = ListView4.Items(icc).SubItems(3).Text
-                    objSheet.Cells(RowScore, 2) = ListView4.Items(icc).SubItems(4).Text
-                    objSheet.Cells(RowScore, 3) = ListView4.Items(icc).SubItems(5).Text & "/" & ListView4.Items(icc).SubItems(6).Text
+                    objSheet.Cells(subjectRow, 1) = ListView4.Items(icc).SubItems(3).Text
+                    objSheet.Cells(subjectRow, 2) = ListView4.Items(icc).SubItems(4).Text
+                    objSheet.Cells(subjectRow, 3) = ListView4.Items(icc).SubItems(5).Text & "/" & ListView4.Items(icc).SubItems(6).Text
 
 
-                    RowScore = RowScore + 1
+                    subjectRow = subjectRow + 1
 
                     ' Int rounds down, so "2.7" counts as 2. Empty or non-numeric text throws.
                     ' Example: items 2/3 and 1/2 give "3/5" in C29, matching the per-row format of

@@ -5,20 +5,16 @@ Partial Public Class frmTabelManament
     Inherits System.Windows.Forms.Form
 
     Sub DupTableStudent()
-        Dim objFileCopy As String = Application.StartupPath & "\ORGStudent.Tem"
-        Dim objFileNew As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ORGStudent.xlsx"
+        Dim SourceFile As String = Application.StartupPath & "\ORGStudent.Tem"
+        Dim TargetFile As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ORGStudent.xlsx"
         ' Any earlier output file is overwritten, so each run starts again from the template.
-        System.IO.File.Copy(objFileCopy, objFileNew, True)
-        Dim Ex As Excel.Application = New Excel.ApplicationClass
-        Dim book As Excel.Workbook = Ex.Workbooks.Open(objFileNew)
+        System.IO.File.Copy(SourceFile, TargetFile, True)
+        Dim objApp As Excel.Application = New Excel.ApplicationClass
+        Dim book As Excel.Workbook = objApp.Workbooks.Open(TargetFile)
         Dim sheet As Excel.Worksheet
         Dim acValue1, acValue2 As String
-        Dim sClass As String
-        Dim sRoomName As String
-        Dim sHoumroom As String
-        Dim sPnoname As String
-        Dim sClassRangeFirse As Integer
-        Dim inum As Integer
+        Dim depName As String
+        Dim iRow As Integer
         ' The workbook is saved only when every sheet was filled; Excel is quit either way.
         Try
         For a = 0 To ListView3.Items.Count - 1
@@ -42,15 +38,11 @@ Partial Public Class frmTabelManament
                 ' rows and valid as an Excel sheet name, or the rename fails.
                 book.Worksheets(2).Name = ListView3.Items(a).SubItems(2).Text
                 sheet = book.Worksheets(ListView3.Items(a).SubItems(2).Text)
-                sClassRangeFirse = 2 ' ก าหนดพื้นที่ที่ต้องการ Merge เป็นค่าของ C  เริ่มต้น 2
-                sClass = ListView3.Items(a).SubItems(3).Text
+                depName = ListView3.Items(a).SubItems(3).Text
 
-                sRoomName = ""
-                sHoumroom = ""
-                sPnoname = ""
                 ' Each day takes four rows, one per label of the slot. Day A starts at row 6 and
                 ' each later day starts four rows down, so day F takes rows 26 to 29.
-                inum = 6
+                iRow = 6
                 ' Period p sits in column p + 6, and each pass compares period s - 6 with s - 5.
                 ' So s stops at 14, where period 8 is compared with period 9. Example: if A3 and
                 ' A4 share a subject number, columns 9 and 10 are merged.
@@ -65,16 +57,16 @@ Partial Public Class frmTabelManament
                     If (t1.lblSNo.Text = t2.lblSNo.Text And t1.lblSNo.Text <> "") Then
                         ' All merges run before any period is written, so no merge has to discard
                         ' text written by this method.
-                        sheet.Range(sheet.Cells(inum, s), sheet.Cells(inum, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 1, s), sheet.Cells(inum + 1, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 2, s), sheet.Cells(inum + 2, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 3, s), sheet.Cells(inum + 3, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow, s), sheet.Cells(iRow, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 1, s), sheet.Cells(iRow + 1, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 2, s), sheet.Cells(iRow + 2, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 3, s), sheet.Cells(iRow + 3, s + 1)).Merge()
 
                     End If
 
                 Next
                 'Day 2
-                inum = 10
+                iRow = 10
 
                 For s = 7 To 14
                     acValue1 = "B" & s - 6 & ""
@@ -82,17 +74,17 @@ Partial Public Class frmTabelManament
                     Dim t1 As TimeItem = Me.Panel1.Controls(acValue1)
                     Dim t2 As TimeItem = Me.Panel1.Controls(acValue2)
                     If (t1.lblSNo.Text = t2.lblSNo.Text And t1.lblSNo.Text <> "") Then
-                        sheet.Range(sheet.Cells(inum, s), sheet.Cells(inum, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 1, s), sheet.Cells(inum + 1, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 2, s), sheet.Cells(inum + 2, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 3, s), sheet.Cells(inum + 3, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow, s), sheet.Cells(iRow, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 1, s), sheet.Cells(iRow + 1, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 2, s), sheet.Cells(iRow + 2, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 3, s), sheet.Cells(iRow + 3, s + 1)).Merge()
 
 
                     End If
 
                 Next
                 'Day 3
-                inum = 14
+                iRow = 14
 
                 For s = 7 To 14
                     acValue1 = "C" & s - 6 & ""
@@ -100,17 +92,17 @@ Partial Public Class frmTabelManament
                     Dim t1 As TimeItem = Me.Panel1.Controls(acValue1)
                     Dim t2 As TimeItem = Me.Panel1.Controls(acValue2)
                     If (t1.lblSNo.Text = t2.lblSNo.Text And t1.lblSNo.Text <> "") Then
-                        sheet.Range(sheet.Cells(inum, s), sheet.Cells(inum, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 1, s), sheet.Cells(inum + 1, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 2, s), sheet.Cells(inum + 2, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 3, s), sheet.Cells(inum + 3, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow, s), sheet.Cells(iRow, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 1, s), sheet.Cells(iRow + 1, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 2, s), sheet.Cells(iRow + 2, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 3, s), sheet.Cells(iRow + 3, s + 1)).Merge()
 
 
                     End If
 
                 Next
                 'Day 4
-                inum = 18
+                iRow = 18
 
                 For s = 7 To 14
                     acValue1 = "D" & s - 6 & ""
@@ -118,17 +110,17 @@ Partial Public Class frmTabelManament
                     Dim t1 As TimeItem = Me.Panel1.Controls(acValue1)
                     Dim t2 As TimeItem = Me.Panel1.Controls(acValue2)
                     If (t1.lblSNo.Text = t2.lblSNo.Text And t1.lblSNo.Text <> "") Then
-                        sheet.Range(sheet.Cells(inum, s), sheet.Cells(inum, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 1, s), sheet.Cells(inum + 1, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 2, s), sheet.Cells(inum + 2, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 3, s), sheet.Cells(inum + 3, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow, s), sheet.Cells(iRow, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 1, s), sheet.Cells(iRow + 1, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 2, s), sheet.Cells(iRow + 2, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 3, s), sheet.Cells(iRow + 3, s + 1)).Merge()
 
 
                     End If
 
                 Next
                 'Day 5
-                inum = 22
+                iRow = 22
 
                 For s = 7 To 14
                     acValue1 = "E" & s - 6 & ""
@@ -136,17 +128,17 @@ Partial Public Class frmTabelManament
                     Dim t1 As TimeItem = Me.Panel1.Controls(acValue1)
                     Dim t2 As TimeItem = Me.Panel1.Controls(acValue2)
                     If (t1.lblSNo.Text = t2.lblSNo.Text And t1.lblSNo.Text <> "") Then
-                        sheet.Range(sheet.Cells(inum, s), sheet.Cells(inum, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 1, s), sheet.Cells(inum + 1, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 2, s), sheet.Cells(inum + 2, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 3, s), sheet.Cells(inum + 3, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow, s), sheet.Cells(iRow, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 1, s), sheet.Cells(iRow + 1, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 2, s), sheet.Cells(iRow + 2, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 3, s), sheet.Cells(iRow + 3, s + 1)).Merge()
 
 
                     End If
 
                 Next
                 'Day 6
-                inum = 26
+                iRow = 26
 
                 For s = 7 To 14
                     acValue1 = "F" & s - 6 & ""
@@ -154,10 +146,10 @@ Partial Public Class frmTabelManament
                     Dim t1 As TimeItem = Me.Panel1.Controls(acValue1)
                     Dim t2 As TimeItem = Me.Panel1.Controls(acValue2)
                     If (t1.lblSNo.Text = t2.lblSNo.Text And t1.lblSNo.Text <> "") Then
-                        sheet.Range(sheet.Cells(inum, s), sheet.Cells(inum, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 1, s), sheet.Cells(inum + 1, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 2, s), sheet.Cells(inum + 2, s + 1)).Merge()
-                        sheet.Range(sheet.Cells(inum + 3, s), sheet.Cells(inum + 3, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow, s), sheet.Cells(iRow, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 1, s), sheet.Cells(iRow + 1, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 2, s), sheet.Cells(iRow + 2, s + 1)).Merge()
+                        sheet.Range(sheet.Cells(iRow + 3, s), sheet.Cells(iRow + 3, s + 1)).Merge()
 
 
                     End If
@@ -165,7 +157,7 @@ Partial Public Class frmTabelManament
                 Dim nametextno As TimeItem
 
 
-                inum = 6
+                iRow = 6
                 ' The write loop reaches period 9 (column 15), one period past the merge loop,
                 ' because it needs no following period.
                 For y As Integer = 7 To 15 'loop แต่ละคาบ
@@ -174,88 +166,88 @@ Partial Public Class frmTabelManament
                     ' A slot with no subject number keeps whatever the template has in its cells.
                     If (nametextno.lblSNo.Text <> "") Then
 
-                        sheet.Cells(inum, y) = nametextno.lblSNo.Text
-                        sheet.Cells(inum + 1, y) = nametextno.lblSName.Text
-                        sheet.Cells(inum + 2, y) = nametextno.lblCNo.Text
-                        sheet.Cells(inum + 3, y) = nametextno.lblRNo.Text
+                        sheet.Cells(iRow, y) = nametextno.lblSNo.Text
+                        sheet.Cells(iRow + 1, y) = nametextno.lblSName.Text
+                        sheet.Cells(iRow + 2, y) = nametextno.lblCNo.Text
+                        sheet.Cells(iRow + 3, y) = nametextno.lblRNo.Text
 
                     End If
 
                 Next
 
 
-                inum = 10
+                iRow = 10
                 For y As Integer = 7 To 15 'loop แต่ละคาบ
                     acValue1 = "B" & y - 6
                     nametextno = Me.Panel1.Controls(acValue1)
                     If (nametextno.lblSNo.Text <> "") Then
 
-                        sheet.Cells(inum, y) = nametextno.lblSNo.Text
-                        sheet.Cells(inum + 1, y) = nametextno.lblSName.Text
-                        sheet.Cells(inum + 2, y) = nametextno.lblCNo.Text
-                        sheet.Cells(inum + 3, y) = nametextno.lblRNo.Text
+                        sheet.Cells(iRow, y) = nametextno.lblSNo.Text
+                        sheet.Cells(iRow + 1, y) = nametextno.lblSName.Text
+                        sheet.Cells(iRow + 2, y) = nametextno.lblCNo.Text
+                        sheet.Cells(iRow + 3, y) = nametextno.lblRNo.Text
 
                     End If
 
                 Next
 
-                inum = 14
+                iRow = 14
                 For y As Integer = 7 To 15 'loop แต่ละคาบ
                     acValue1 = "C" & y - 6
                     nametextno = Me.Panel1.Controls(acValue1)
                     If (nametextno.lblSNo.Text <> "") Then
 
-                        sheet.Cells(inum, y) = nametextno.lblSNo.Text
-                        sheet.Cells(inum + 1, y) = nametextno.lblSName.Text
-                        sheet.Cells(inum + 2, y) = nametextno.lblCNo.Text
-                        sheet.Cells(inum + 3, y) = nametextno.lblRNo.Text
+                        sheet.Cells(iRow, y) = nametextno.lblSNo.Text
+                        sheet.Cells(iRow + 1, y) = nametextno.lblSName.Text
+                        sheet.Cells(iRow + 2, y) = nametextno.lblCNo.Text
+                        sheet.Cells(iRow + 3, y) = nametextno.lblRNo.Text
 
                     End If
 
                 Next
-                inum = 18
+                iRow = 18
                 For y As Integer = 7 To 15 'loop แต่ละคาบ
                     acValue1 = "D" & y - 6
                     nametextno = Me.Panel1.Controls(acValue1)
                     If (nametextno.lblSNo.Text <> "") Then
 
-                        sheet.Cells(inum, y) = nametextno.lblSNo.Text
-                        sheet.Cells(inum + 1, y) = nametextno.lblSName.Text
-                        sheet.Cells(inum + 2, y) = nametextno.lblCNo.Text
-                        sheet.Cells(inum + 3, y) = nametextno.lblRNo.Text
+                        sheet.Cells(iRow, y) = nametextno.lblSNo.Text
+                        sheet.Cells(iRow + 1, y) = nametextno.lblSName.Text
+                        sheet.Cells(iRow + 2, y) = nametextno.lblCNo.Text
+                        sheet.Cells(iRow + 3, y) = nametextno.lblRNo.Text
 
                     End If
 
                 Next
 
 
-                inum = 22
+                iRow = 22
                 For y As Integer = 7 To 15 'loop แต่ละคาบ
                     acValue1 = "E" & y - 6
                     nametextno = Me.Panel1.Controls(acValue1)
                     If (nametextno.lblSNo.Text <> "") Then
 
 
-                        sheet.Cells(inum, y) = nametextno.lblSNo.Text
-                        sheet.Cells(inum + 1, y) = nametextno.lblSName.Text
-                        sheet.Cells(inum + 2, y) = nametextno.lblCNo.Text
-                        sheet.Cells(inum + 3, y) = nametextno.lblRNo.Text
+                        sheet.Cells(iRow, y) = nametextno.lblSNo.Text
+                        sheet.Cells(iRow + 1, y) = nametextno.lblSName.Text
+                        sheet.Cells(iRow + 2, y) = nametextno.lblCNo.Text
+                        sheet.Cells(iRow + 3, y) = nametextno.lblRNo.Text
 
 
                     End If
 
                 Next
-                inum = 26
+                iRow = 26
                 For y As Integer = 7 To 15 'loop แต่ละคาบ
                     acValue1 = "F" & y - 6
                     nametextno = Me.Panel1.Controls(acValue1)
                     If (nametextno.lblSNo.Text <> "") Then
 
 
-                        sheet.Cells(inum, y) = nametextno.lblSNo.Text
-                        sheet.Cells(inum + 1, y) = nametextno.lblSName.Text
-                        sheet.Cells(inum + 2, y) = nametextno.lblCNo.Text
-                        sheet.Cells(inum + 3, y) = nametextno.lblRNo.Text
+                        sheet.Cells(iRow, y) = nametextno.lblSNo.Text
+                        sheet.Cells(iRow + 1, y) = nametextno.lblSName.Text
+                        sheet.Cells(iRow + 2, y) = nametextno.lblCNo.Text
+                        sheet.Cells(iRow + 3, y) = nametextno.lblRNo.Text
 
 
                     End If
@@ -265,7 +257,7 @@ Partial Public Class frmTabelManament
                 ' The term value is joined with no space between it and the caption.
                 sheet.Cells(4, 2) = "ภาคเรียนที่" & config.SetOnterm
 
-                sheet.Cells(5, 2) = "แผนกวิชา" & sClass
+                sheet.Cells(5, 2) = "แผนกวิชา" & depName
                 sheet.Cells(7, 2) = ListView3.Items(a).SubItems(2).Text
                 sheet.Cells(8, 2) = ListView3.Items(a).SubItems(4).Text
                 ' Row 33 holds the signer names in parentheses, and row 34 holds the department
@@ -278,9 +270,8 @@ Partial Public Class frmTabelManament
                 sheet.Cells(33, 13) = "(" & config.Sman3 & ")"
                 sheet.Cells(34, 1) = "หัวหน้าแผนกวิชา" & ListView3.Items(a).SubItems(3).Text
 
-                Dim sRow, pc, sc, tc As Integer
-                sRow = 21
-                sc = 12
+                Dim pc, subjectRow, tc As Integer
+                subjectRow = 12
                 ' Both totals start at zero for every highlighted class, so each sheet shows only
                 ' its own hours.
                 pc = 0
@@ -290,10 +281,10 @@ Partial Public Class frmTabelManament
                 ' subjects. An 18th would land on row 29, whose column C is then replaced by the
                 ' totals.
                 For n As Integer = 0 To ListView4.Items.Count - 1
-                    sheet.Cells(sc, 1) = ListView4.Items(n).SubItems(3).Text
-                    sheet.Cells(sc, 2) = ListView4.Items(n).SubItems(4).Text
-                    sheet.Cells(sc, 3) = ListView4.Items(n).SubItems(5).Text & "/" & ListView4.Items(n).SubItems(6).Text
-                    sc = sc + 1
+                    sheet.Cells(subjectRow, 1) = ListView4.Items(n).SubItems(3).Text
+                    sheet.Cells(subjectRow, 2) = ListView4.Items(n).SubItems(4).Text
+                    sheet.Cells(subjectRow, 3) = ListView4.Items(n).SubItems(5).Text & "/" & ListView4.Items(n).SubItems(6).Text
+                    subjectRow = subjectRow + 1
                     ' Int throws on empty or non-numeric text and truncates fractions. For
                     ' example, "2.5" counts as 2.
                     tc = tc + Int(ListView4.Items(n).SubItems(5).Text)
@@ -311,8 +302,8 @@ Partial Public Class frmTabelManament
         Throw
         Finally
         ' Excel is quit after the workbook is closed, before the references are released.
-        Ex.Quit()
-        releaseObject(Ex)
+        objApp.Quit()
+        releaseObject(objApp)
         releaseObject(book)
         releaseObject(sheet)
         End Try

@@ -54,26 +54,16 @@ Partial Public Class frmTabelManament
                 ' The teacher name becomes the sheet name and must be a valid sheet name, because
                 ' Excel rejects a name that duplicates an existing sheet.
                 ObjReport.Worksheets(2).Name = ListView2.Items(i).SubItems(2).Text
-                WKS = CType(ObjReport.Worksheets(ListView2.Items(i).SubItems(2).Text), Excel.Worksheet)
+                WKS = ObjReport.Worksheets(ListView2.Items(i).SubItems(2).Text)
 
                 Dim SS As TimeItem
                 Dim TT As TimeItem
 
-                Dim MRank As Integer
-                Dim MNo As String
                 Dim MDep As String
-                Dim KeySum As String
                 Dim KeyS As String, KeyE As String
-                Dim StatClass As Integer
-                Dim MPlace As Integer, MStart As Integer
-                Dim MSum As String
-
-                MRank = 2
+                Dim MPlace As Integer
 
                 MDep = ListView2.Items(i).SubItems(4).Text
-                MSum = ListView2.Items(i).SubItems(7).Text
-                KeySum = ListView2.Items(i).SubItems(5).Text
-                MNo = ListView2.Items(i).SubItems(6).Text
 
                 ' Each day takes four rows: subject number, subject name, class number and room.
                 ' Days A to F start at rows 6, 10, 14, 18, 22 and 26, and column X holds period
@@ -264,9 +254,6 @@ Partial Public Class frmTabelManament
                 WKS.Cells(33, 3) = "(" & Sman1 & ")"
                 WKS.Cells(33, 9) = "(" & Sman2 & ")"
                 WKS.Cells(33, 13) = "(" & Sman3 & ")"
-                Dim CPlace As Integer
-                Dim DPlace As Integer
-
                 Dim CHRCount As Integer
                 Dim DHRCount As Integer
 
