@@ -386,26 +386,24 @@ Public Class frmPlanner
     End Sub
 
     Private Sub mnuChangeT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChangeT.Click
-        ' This local hides the Tid text box inside this method; LoadTeacher still reads the text
-        ' box.
-        Dim Tid As String = ""
+        Dim teacherId As String = ""
         Dim f As New frmTeacherList
         If CheckBox1.Checked = True Then
             f.OnlyDepIP = True
         End If
         f.ShowDialog()
         If f.SelectStatus Then
-            Tid = f.SelectValue
+            teacherId = f.SelectValue
             LoadTeacher()
         End If
         f.Dispose()
         Try
-            If selectrow = -1 Or Tid = "" Then
+            If selectrow = -1 Or teacherId = "" Then
                 Exit Sub
             End If
             ' Column 8 holds AutoId. An empty value fails the conversion to Integer and is
             ' swallowed by the empty Catch.
-            changePlanT(Tid, ListView1.Items(selectrow).SubItems(8).Text)
+            changePlanT(teacherId, ListView1.Items(selectrow).SubItems(8).Text)
         Catch ex As Exception
         End Try
 
