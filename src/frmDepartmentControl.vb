@@ -156,7 +156,7 @@ Public Class frmDepartmentControl
 
     End Sub
 
-    Private Sub CusId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DepId.KeyPress
+    Private Sub DepId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DepId.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             ' The buttons are enabled before the lookup so that HaveRows can then disable delete
             ' again when the code is new.
@@ -165,12 +165,12 @@ Public Class frmDepartmentControl
         End If
     End Sub
 
-    Private Sub CusId_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepId.LostFocus
+    Private Sub DepId_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepId.LostFocus
         SetControl(True)
         Call HaveRows()
     End Sub
 
-    Private Sub CusId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepId.TextChanged
+    Private Sub DepId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepId.TextChanged
         ' Any edit to the code disables the buttons until the new code is looked up, so HV cannot
         ' still belong to the previous code.
         Call SetControl(False)
@@ -191,7 +191,7 @@ Public Class frmDepartmentControl
         frm.Dispose()
     End Sub
 
-    Private Sub frmCustomerControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDepartmentControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Nothing can be saved or deleted until a code has been looked up.
         Call SetControl(False)
     End Sub

@@ -180,7 +180,7 @@ Public Class frmGroupControl
     ''' <summary>
     ''' Enter (character 13) runs the same lookup as leaving the field.
     ''' </summary>
-    Private Sub CusId_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GId.KeyPress
+    Private Sub GId_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GId.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             SetControl(True)
             HaveRows()
@@ -189,7 +189,7 @@ Public Class frmGroupControl
         End If
     End Sub
 
-    Private Sub CusId_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GId.LostFocus
+    Private Sub GId_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GId.LostFocus
         SetControl(True)
         HaveRows()
     End Sub
@@ -198,7 +198,7 @@ Public Class frmGroupControl
     ''' Any edit to the code disables the buttons until a lookup runs, so btOk never acts on an HV
     ''' left over from a different code.
     ''' </summary>
-    Private Sub CusId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GId.TextChanged
+    Private Sub GId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GId.TextChanged
         SetControl(False)
     End Sub
 
@@ -221,7 +221,7 @@ Public Class frmGroupControl
         pname.Dispose()
     End Sub
 
-    Private Sub frmCustomerControl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGroupControl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetControl(False)
     End Sub
 

@@ -145,7 +145,7 @@ Public Class frmRoomControl
         End If
     End Sub
 
-    Private Sub CusId_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles roomId.KeyPress
+    Private Sub roomId_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles roomId.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then ' Enter key pressed
             ' Enable first, then look up, so HaveRows leaves delete enabled only when the room
             ' exists.
@@ -154,12 +154,12 @@ Public Class frmRoomControl
         End If
     End Sub
 
-    Private Sub CusId_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles roomId.LostFocus
+    Private Sub roomId_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles roomId.LostFocus
         SetControl(True)
         HaveRows()
     End Sub
 
-    Private Sub CusId_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles roomId.TextChanged
+    Private Sub roomId_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles roomId.TextChanged
         ' Any edit to the code disables the buttons, so nothing acts on an HV left from an earlier
         ' code.
         SetControl(False)
@@ -182,7 +182,7 @@ Public Class frmRoomControl
         F.Dispose()
     End Sub
 
-    Private Sub frmCustomerControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRoomControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' All three buttons stay disabled until a room code has been looked up.
         SetControl(False)
 

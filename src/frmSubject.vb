@@ -187,7 +187,7 @@ Public Class frmSubject
 
     End Sub
 
-    Private Sub CusId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubId.KeyPress
+    Private Sub SubId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubId.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             ' Enables the buttons first so HaveRows can then set btDelete from whether the row
             ' exists.
@@ -196,12 +196,12 @@ Public Class frmSubject
         End If
     End Sub
 
-    Private Sub CusId_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles SubId.LostFocus
+    Private Sub SubId_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles SubId.LostFocus
         SetControl(True)
         HaveRows()
     End Sub
 
-    Private Sub CusId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubId.TextChanged
+    Private Sub SubId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubId.TextChanged
         ' Any change to the code disables OK, Cancel and Delete until Enter, leaving the field or
         ' picking from the list runs the lookup.
         SetControl(False)
@@ -224,7 +224,7 @@ Public Class frmSubject
         frmViewSubject.Dispose()
     End Sub
 
-    Private Sub frmCustomerControl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSubject_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call SetControl(False)
     End Sub
     Sub SetControl(ByVal status As Boolean)

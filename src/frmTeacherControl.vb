@@ -173,20 +173,20 @@ Public Class frmTeacherControl
 
     End Sub
 
-    Private Sub CusId_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tid.KeyPress
+    Private Sub Tid_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tid.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             SetControl(True)
             HaveRows()
         End If
     End Sub
 
-    Private Sub CusId_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tid.LostFocus
+    Private Sub Tid_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tid.LostFocus
         ' Leaving the code box also runs the lookup, so tabbing away has the same effect as Enter.
         SetControl(True)
         HaveRows()
     End Sub
 
-    Private Sub CusId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tid.TextChanged
+    Private Sub Tid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tid.TextChanged
         ' Keeps OK and Delete off while the code differs from the last lookup, so HV cannot refer
         ' to another teacher.
         SetControl(False)
@@ -211,7 +211,7 @@ Public Class frmTeacherControl
 
     End Sub
 
-    Private Sub frmCustomerControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTeacherControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetControl(False)
 
     End Sub

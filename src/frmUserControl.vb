@@ -154,20 +154,20 @@ Public Class frmUserControl
         End If
     End Sub
 
-    Private Sub CusId_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles User_name.KeyPress
+    Private Sub User_name_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles User_name.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             SetControl(True)
             HaveRows()
         End If
     End Sub
 
-    Private Sub CusId_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles User_name.LostFocus
+    Private Sub User_name_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles User_name.LostFocus
         SetControl(True)
         HaveRows()
 
     End Sub
 
-    Private Sub CusId_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles User_name.TextChanged
+    Private Sub User_name_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles User_name.TextChanged
         If Not User_name.Focused Then HaveRows()
 
     End Sub
@@ -189,7 +189,7 @@ Public Class frmUserControl
 
     End Sub
 
-    Private Sub frmCustomerControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmUserControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetControl(False)
     End Sub
     Public Sub SetControl(ByVal status As Boolean)
