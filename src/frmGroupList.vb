@@ -4,7 +4,7 @@ Public Class frmGroupList
     Public SelectValue As String = ""
     Public SelectId As Integer = -1
     Public OnlyDepIP As Boolean = False
-    Private Sub frmProductList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmGroupList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadData()
     End Sub
 

@@ -12,7 +12,7 @@ Public Class frmRoomList
     Public SelectId As Integer = -1
     Public OnlyDepIP As Boolean = False
 
-    Private Sub frmProductList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRoomList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         LoadData()
 

@@ -4,7 +4,7 @@ Public Class frmSubjectList
     Public SelectStatus As Boolean = False
     Public SelectValue As String = ""
     Public SelectId As Integer = -1
-    Private Sub frmProductList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSubjectList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call LoadData()
     End Sub
     Public Sub LoadData()

@@ -13,7 +13,7 @@ Partial Public Class frmTabelManament
 
     '/*********************************************************************
     'SHOWTABLE COMMAND SECTION
-    Private Sub MKTable_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTabelManament_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The term is set before any loading, because LoadPlaner filters on onTerm.Text.
         onTerm.Text = myterm
         MessageBox.Show(config.myterm)

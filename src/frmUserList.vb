@@ -3,7 +3,7 @@ Public Class frmUserList
     Public SelectStatus As Boolean = False
     Public SelectValue As String = ""
     Public SelectId As Integer = -1
-    Private Sub frmProductList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmUserList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadData()
     End Sub
     Public Sub LoadData()
