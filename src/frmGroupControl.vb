@@ -241,13 +241,13 @@ Public Class frmGroupControl
     ''' <summary>
     ''' Enter moves on to the department code.
     ''' </summary>
-    Private Sub DepName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Gname.KeyPress
+    Private Sub Gname_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Gname.KeyPress
         If (Asc(e.KeyChar) = Keys.Enter) Then
             DepId.Focus()
         End If
     End Sub
 
-    Private Sub DepChief_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DepId.KeyPress
+    Private Sub DepId_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DepId.KeyPress
         If (Asc(e.KeyChar) = Keys.Enter) Then
             Havedep()
             Tid.Focus()

@@ -198,13 +198,13 @@ Public Class frmRoomControl
         Me.Close()
     End Sub
 
-    Private Sub DepName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles roomName.KeyPress
+    Private Sub roomName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles roomName.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then ' Enter key pressed
             roomRemark.Focus()
         End If
     End Sub
 
-    Private Sub DepChief_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles roomRemark.KeyPress
+    Private Sub roomRemark_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles roomRemark.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then ' Enter key pressed
             roomfor.Focus()
         End If

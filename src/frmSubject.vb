@@ -211,7 +211,7 @@ Public Class frmSubject
         DeleteData()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSelect.Click
+    Private Sub btSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSelect.Click
         Dim frmViewSubject As New frmSubjectList
         frmViewSubject.ShowDialog()
         If frmViewSubject.SelectStatus = True Then
@@ -237,13 +237,13 @@ Public Class frmSubject
         Me.Close()
     End Sub
 
-    Private Sub DepName_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubjectsName.KeyPress
+    Private Sub SubjectsName_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubjectsName.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             SubTitel.Focus()
         End If
     End Sub
 
-    Private Sub DepChief_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubTitel.KeyPress
+    Private Sub SubTitel_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubTitel.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             CreditValue.Focus()
         End If

@@ -1,5 +1,5 @@
 Imports System.Data.SqlClient
-Imports Crystaldecisions.CrystalReports.Engine
+Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class frmTabelManament
     Inherits System.Windows.Forms.Form
 

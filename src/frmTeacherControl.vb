@@ -228,14 +228,14 @@ Public Class frmTeacherControl
         Me.Close()
     End Sub
 
-    Private Sub DepName_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TFullname.KeyPress
+    Private Sub TFullname_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TFullname.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             Me.TNickname.Focus()
         End If
 
     End Sub
 
-    Private Sub DepChief_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TNickname.KeyPress
+    Private Sub TNickname_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TNickname.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             Me.DepId.Focus()
         End If

@@ -200,13 +200,13 @@ Public Class frmUserControl
         Me.Close()
     End Sub
 
-    Private Sub DepName_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Full_name.KeyPress
+    Private Sub Full_name_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Full_name.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             TryPass_word.Focus()
         End If
     End Sub
 
-    Private Sub DepChief_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TryPass_word.KeyPress
+    Private Sub TryPass_word_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TryPass_word.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             Pass_word.Focus()
         End If
