@@ -110,8 +110,7 @@ Public Class ClsCommand
 
     Public Function ExcData2(ByVal sql As String, ByVal f As String) As Integer
 
-        Dim filePath As String = f
-        Dim fs As New FileStream(filePath, FileMode.Open, FileAccess.Read)
+        Dim fs As New FileStream(f, FileMode.Open, FileAccess.Read)
         Dim br As New BinaryReader(fs)
         ' The array is sized to the file length in bytes; a 2048-byte file gives indexes 0 to
         ' 2047.
@@ -137,8 +136,7 @@ Public Class ClsCommand
     End Function
     Public Function ExcData3(ByVal sql As String, ByVal f As String) As Integer
 
-        Dim filePath As String = f
-        Dim fs As New FileStream(filePath, FileMode.Open, FileAccess.Read)
+        Dim fs As New FileStream(f, FileMode.Open, FileAccess.Read)
         Dim br As New BinaryReader(fs)
         Dim ImageData() As Byte = New Byte(CInt(fs.Length) - 1) {}
         br.Read(ImageData, 0, fs.Length)

@@ -76,14 +76,11 @@ Public Class formatData
     'Param InputyourDate as Date
     'Return yyyy/MM/dd
     Public Function dtformatYYYYMMdd(ByVal InputyourDate As Date) As String
-        Dim str As String
-        str = InputyourDate.ToString("yyyy/MM/dd", System.Globalization.DateTimeFormatInfo.InvariantInfo)
-        Return str
+        Return InputyourDate.ToString("yyyy/MM/dd", System.Globalization.DateTimeFormatInfo.InvariantInfo)
     End Function
 
     Public Sub ListViewSetColor(ByVal l As ListView)
-        Dim rowColor As New Color
-        rowColor = System.Drawing.Color.FromArgb(&HF1, &HF0, &HC8)
+        Dim rowColor As Color = System.Drawing.Color.FromArgb(&HF1, &HF0, &HC8)
         Dim i As Integer = 0
         Dim jumpEven As Boolean = False
         For i = 0 To l.Items.Count - 1
@@ -154,9 +151,7 @@ Public Class formatData
         Next
     End Sub
     Public Function GetFileNameFromPath(ByVal FullPath As String) As String
-        Dim fileName As String = ""
-        fileName = IO.Path.GetFileName(FullPath)
-        Return fileName
+        Return IO.Path.GetFileName(FullPath)
     End Function
 
 
